@@ -1,0 +1,57 @@
+Partial Class POSForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Logout As System.Windows.Forms.PictureBox
+    Friend WithEvents Stare As System.Windows.Forms.Label
+    Friend WithEvents _1 As System.Windows.Forms.Button
+    Friend WithEvents _2 As System.Windows.Forms.Button
+    Friend WithEvents _3 As System.Windows.Forms.Button
+    Friend WithEvents _6 As System.Windows.Forms.Button
+    Friend WithEvents _5 As System.Windows.Forms.Button
+    Friend WithEvents _4 As System.Windows.Forms.Button
+    Friend WithEvents _9 As System.Windows.Forms.Button
+    Friend WithEvents _8 As System.Windows.Forms.Button
+    Friend WithEvents _7 As System.Windows.Forms.Button
+    Friend WithEvents _C As System.Windows.Forms.Button
+    Friend WithEvents _PONT As System.Windows.Forms.Button
+    Friend WithEvents _0 As System.Windows.Forms.Button
+    Friend WithEvents _ENTER As System.Windows.Forms.Button
+    Friend WithEvents ActComanda As System.Windows.Forms.ListView
+    Friend WithEvents tboxBAR As System.Windows.Forms.TextBox
+    Friend WithEvents _CEC As System.Windows.Forms.Button
+    Friend WithEvents _CARD As System.Windows.Forms.Button
+    Friend WithEvents lblBonTotal As System.Windows.Forms.Label
+    Friend WithEvents lblIncasatCash As System.Windows.Forms.Label
+    Friend WithEvents lblIncasatCard As System.Windows.Forms.Label
+    Friend WithEvents lblTotalIncasat As System.Windows.Forms.Label
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents _CASH As System.Windows.Forms.Button
+    Friend WithEvents btnInchidere As System.Windows.Forms.Button
+    Friend WithEvents lblIncasatCEC As System.Windows.Forms.Label
+    Friend WithEvents _DecontareCredit As System.Windows.Forms.Button
+    Friend WithEvents _ClientFidel As System.Windows.Forms.Button
+    Friend WithEvents DeleteBtn As System.Windows.Forms.PictureBox
+    Friend WithEvents ModifCant As System.Windows.Forms.PictureBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents b4 As System.Windows.Forms.Button
+    Friend WithEvents b3 As System.Windows.Forms.Button
+    Friend WithEvents b2 As System.Windows.Forms.Button
+    Friend WithEvents b1 As System.Windows.Forms.Button
+    Friend WithEvents sb4 As System.Windows.Forms.Button
+    Friend WithEvents sb2 As System.Windows.Forms.Button
+    Friend WithEvents sb3 As System.Windows.Forms.Button
+    Friend WithEvents sb1 As System.Windows.Forms.Button
+    Friend WithEvents b12 As System.Windows.Forms.Button
+    Friend WithEvents b11 As System.Windows.Forms.Button
+    Friend WithEvents b10 As System.Windows.Forms.Button
+    Friend WithEvents b9 As System.Windows.Forms.Button
+    Friend WithEvents b8 As System.Windows.Forms.Button
+    Friend WithEvents b7 As System.Windows.Forms.Button
+    Friend WithEvents b6 As System.Windows.Forms.Button
+    Friend WithEvents b5 As System.Windows.Forms.Button
+    Friend WithEvents sb12 As System.Windows.Forms.Button
+    Friend WithEvents sb10 As System.Windows.Forms.Button
+End Class

@@ -52,7 +52,8 @@ Public Class Tfunc
 
         If simulate = True Then
             TCONTSIM.ACCEPTCOMMAND(lctext)
-            tmp = TCONTSIM.OUTPUT
+            ' The reply is framed as the port's reply would be, with STX first.
+            tmp = Chr(2) + TCONTSIM.OUTPUT
             tport.WriteTimeout = 100
             tport.ReadTimeout = 100
             resp = "ACK"
@@ -148,22 +149,24 @@ Public Class Tfunc
 
         End If 'simulat
 
-        ' The reply is read once, after this fixed pause. Bytes that arrive later are left in the
-        ' buffer, and the next call drains them.
-        If lctext.Chars(1) = "H" Then
+        ' In simulate mode the reply is already in tmp, so there is no pause and the port is
+        ' not read.
+        If simulate = False Then
+            ' The reply is read once, after this fixed pause. Bytes that arrive later are left in the
+            ' buffer, and the next call drains them.
+            If lctext.Chars(1) = "H" Then
 
-            System.Threading.Thread.Sleep(300)
-        Else
+                System.Threading.Thread.Sleep(300)
+            Else
 
-            System.Threading.Thread.Sleep(700)
-        End If
+                System.Threading.Thread.Sleep(700)
+            End If
 
-        tmp = ""
+            tmp = ""
 
 
 
-        NRP = tport.BytesToRead
-        If NRP > 0 Then
+            NRP = tport.BytesToRead
             For i = 0 To NRP - 1
                 Try
                     rwstate = "before read raspuns "
@@ -181,6 +184,8 @@ Public Class Tfunc
                 tmp = tmp + ch
 
             Next
+        End If
+        If tmp.Length > 0 Then
             rwstate = "after read raspuns"
             Me.raspuns = tmp
 
@@ -218,7 +223,8 @@ Public Class Tfunc
 
 
                         ' A Z reply carries the dispenser at 3-4, the status at 5, the reserving
-                        ' cashier at 6 and the product at 7. Amounts and the nozzle follow.
+                        ' cashier at 6 and the two-character product at 7-8. Amounts and the
+                        ' nozzle follow from 9.
                         Case "Z"
                             rwstate = "before Z RASPUNS"
                             Me.NV.Cmd = "0"
@@ -230,24 +236,24 @@ Public Class Tfunc
                             Me.ZV.Oszlop = tmp.Substring(3, 2)
                             Me.ZV.Allapotkod = tmp.Chars(5)
                             Me.ZV.Foglalokassza = tmp.Chars(6)
-                            Me.ZV.Termekkod = tmp.Substring(7, 1)
+                            Me.ZV.Termekkod = tmp.Substring(7, 2)
                             ' In version 1, volume and amount are six digits with two implied
                             ' decimals. For example, "001234" gives 12.34.
                             If Me.tverzio = 1 Then
 
-                                Me.ZV.Mennyiseg = CInt(tmp.Substring(8, 6)) / 100
-                                Me.ZV.Osszeg = CInt(tmp.Substring(14, 6)) / 100
-                                Me.ZV.Pisztoly = CChar(tmp.Substring(20, 1))
+                                Me.ZV.Mennyiseg = CInt(tmp.Substring(9, 6)) / 100
+                                Me.ZV.Osszeg = CInt(tmp.Substring(15, 6)) / 100
+                                Me.ZV.Pisztoly = CChar(tmp.Substring(21, 1))
                             Else
                                 ' In other versions, a digit before each six-digit field gives its
                                 ' decimal position. With position 3, "012345" gives 12345 / 10^3 =
                                 ' 12.345.
                                 Dim tpozitie As Integer
-                                tpozitie = CInt(tmp.Substring(8, 1))
-                                Me.ZV.Mennyiseg = CInt(tmp.Substring(9, 6)) / 10 ^ (6 - tpozitie)
-                                tpozitie = CInt(tmp.Substring(15, 1))
-                                Me.ZV.Osszeg = CInt(tmp.Substring(16, 6)) / 10 ^ (6 - tpozitie)
-                                Me.ZV.Pisztoly = CChar(tmp.Substring(22, 1))
+                                tpozitie = CInt(tmp.Substring(9, 1))
+                                Me.ZV.Mennyiseg = CInt(tmp.Substring(10, 6)) / 10 ^ (6 - tpozitie)
+                                tpozitie = CInt(tmp.Substring(16, 1))
+                                Me.ZV.Osszeg = CInt(tmp.Substring(17, 6)) / 10 ^ (6 - tpozitie)
+                                Me.ZV.Pisztoly = CChar(tmp.Substring(23, 1))
 
                             End If
                             resp = "ACK"
@@ -385,19 +391,19 @@ Public Class Tfunc
                         Me.ZV.Oszlop = tmp.Substring(3, 2)
                         Me.ZV.Allapotkod = tmp.Chars(5)
                         Me.ZV.Foglalokassza = tmp.Chars(6)
-                        Me.ZV.Termekkod = tmp.Substring(7, 1)
+                        Me.ZV.Termekkod = tmp.Substring(7, 2)
                         If Me.tverzio = 1 Then
 
-                            Me.ZV.Mennyiseg = CInt(tmp.Substring(8, 6)) / 100
-                            Me.ZV.Osszeg = CInt(tmp.Substring(14, 6)) / 100
-                            Me.ZV.Pisztoly = CChar(tmp.Substring(20, 1))
+                            Me.ZV.Mennyiseg = CInt(tmp.Substring(9, 6)) / 100
+                            Me.ZV.Osszeg = CInt(tmp.Substring(15, 6)) / 100
+                            Me.ZV.Pisztoly = CChar(tmp.Substring(21, 1))
                         Else
                             Dim tpozitie As Integer
-                            tpozitie = CInt(tmp.Substring(8, 1))
-                            Me.ZV.Mennyiseg = CInt(tmp.Substring(9, 6)) / 10 ^ (6 - tpozitie)
-                            tpozitie = CInt(tmp.Substring(15, 1))
-                            Me.ZV.Osszeg = CInt(tmp.Substring(16, 6)) / 10 ^ (6 - tpozitie)
-                            Me.ZV.Pisztoly = CChar(tmp.Substring(22, 1))
+                            tpozitie = CInt(tmp.Substring(9, 1))
+                            Me.ZV.Mennyiseg = CInt(tmp.Substring(10, 6)) / 10 ^ (6 - tpozitie)
+                            tpozitie = CInt(tmp.Substring(16, 1))
+                            Me.ZV.Osszeg = CInt(tmp.Substring(17, 6)) / 10 ^ (6 - tpozitie)
+                            Me.ZV.Pisztoly = CChar(tmp.Substring(23, 1))
 
                         End If
 

@@ -5,6 +5,7 @@ Public Class Class1
 
     Public Sub New()
         MyBase.New()
+        InitializeComponent()
     End Sub
 
 End Class

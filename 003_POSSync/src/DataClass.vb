@@ -168,7 +168,6 @@ Public Class DataClass
         Dim i As Integer
         Dim j As Integer
         Dim recordNr As Integer
-        Dim tempCh As String
 
         StreamLen = Val(BinIntToStr(Stream, 0))
         streamIndex = 4

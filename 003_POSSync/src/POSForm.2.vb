@@ -19,7 +19,7 @@ Partial Public Class POSForm
         Me.Close()
     End Sub
 
-    Private Sub POSForm_Activated(sender As Object, e As EventArgs)
+    Private Sub POSForm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Dim fiscal As Boolean = True
         Me.lblUtilizator.Text = SelectedCasierName
         Me.lblCasCod.Text = My.Settings.cas_cod
@@ -57,6 +57,57 @@ Partial Public Class POSForm
         Me._CASH.BackColor = Color.SkyBlue
         Me._DecontareCredit.BackColor = Color.LimeGreen
         Me._ClientFidel.BackColor = Color.LimeGreen
+    End Sub
+
+    Private Sub _CASH_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) Handles _CASH.Click, _CARD.Click
+        ' As _CEC_Click, for the cash or the card amount.
+        If TblSync.Rows.Count = 0 Then
+            tboxBAR.Focus()
+            Exit Sub
+        End If
+        If sender Is _CASH Then OnENTEROK = "GETSUMA" Else OnENTEROK = "GETCARD"
+        ActivateCalc(True)
+        ButtonsOFFON("OFF")
+        Me._CEC.BackColor = Color.SkyBlue
+        Me._CARD.BackColor = Color.SkyBlue
+        Me._CASH.BackColor = Color.SkyBlue
+        CType(sender, Button).BackColor = Color.Gold
+        Me._DecontareCredit.BackColor = Color.LimeGreen
+        Me._ClientFidel.BackColor = Color.LimeGreen
+    End Sub
+
+    Private Sub _ClientFidel_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) Handles _ClientFidel.Click, _DecontareCredit.Click, _CardFidelitate.Click
+        ' The next ENTER, or the scanner's Enter in tboxBAR, reads a client with discount, a
+        ' credit client or a loyalty card; both answers turn the button back.
+        If sender Is _ClientFidel Then
+            OnENTEROK = "CLIENT"
+        ElseIf sender Is _DecontareCredit Then
+            OnENTEROK = "CREDIT"
+        Else
+            OnENTEROK = "FIDELITATE"
+        End If
+        GetCode = OnENTEROK
+        ActivateCalc(True)
+        ButtonsOFFON("OFF")
+        CType(sender, Button).BackColor = Color.Gold
+        tboxBAR.Focus()
+    End Sub
+
+    Private Sub _BVF_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) Handles _BVF.Click
+        ' Fixed-value vouchers: their sum becomes the voucher (CEC) amount.
+        If TblSync.Rows.Count = 0 Then
+            tboxBAR.Focus()
+            Exit Sub
+        End If
+        Dim frm As New FormTicheteMasa
+        frm.ShowDialog()
+        frm.Dispose()
+        lblIncasatCEC.Text = Math.Round(sumaValorilor, 2).ToString
+        ListRefresh()
+        tboxBAR.Focus()
     End Sub
 
     Private Sub _ENTER_Click(ByVal sender As System.Object, _

@@ -16,6 +16,21 @@ Partial Public Class POSForm
     Private Sub sb12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sb12.Click
         PBSelect(11)
     End Sub
+    Private Sub sb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sb1.Click, sb2.Click, sb3.Click, sb4.Click, sb5.Click, sb6.Click, sb7.Click, sb8.Click, sb9.Click, sb10.Click
+        PBSelect(Array.IndexOf(Pbuttons, sender))
+    End Sub
+
+    ''' <summary>
+    ''' Opens the category of a category button (its cod in Tag) on the product buttons, from
+    ''' their first page.
+    ''' </summary>
+    Private Sub b_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b1.Click, b2.Click, b3.Click, b4.Click, b5.Click, b6.Click, b7.Click, b8.Click, b9.Click, b10.Click, b11.Click, b12.Click
+        If CType(sender, Button).Tag IsNot Nothing Then
+            ppofset = 0
+            buildPbuttons(CType(sender, Button).Tag)
+        End If
+        tboxBAR.Focus()
+    End Sub
 
     ''' <summary>
     ''' Adds the product behind product button nr to the receipt, or opens it as a category when
@@ -362,6 +377,11 @@ Partial Public Class POSForm
 
             End Select
         End If
+    End Sub
+
+    Private Sub tboxBAR_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tboxBAR.TextChanged
+        ' Card data starts with "%": the entry is masked from then on, as in INPUT.
+        If tboxBAR.Text.Contains("%") Then tboxBAR.PasswordChar = "*"
     End Sub
 
     ''' <summary>

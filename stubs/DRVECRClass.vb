@@ -3,14 +3,16 @@
 ' soon as the payments cover the total the receipt is closed: it is appended to the text file
 ' ecr_receipts.txt in the folder of this assembly (Stubs.dll, beside POSSync.exe) as
 ' "BON FISCAL NR. n", n one more than the last number in that file. A voided receipt is appended as
-' "BON ANULAT" and takes no number. 0 means success; any other result is an error code that
-' GETERRORMESSAGE explains. Only the members the till calls are here.
+' "BON ANULAT" and takes no number. A sale on a tax level the register does not have (outside
+' 1..MAXTAX) is refused. 0 means success; any other result is an error code that GETERRORMESSAGE
+' explains. Only the members the till calls are here.
 
 Namespace sysdrv
 
     Public Class DRVECRClass
 
         Const ERR_NOBON As Integer = 1      ' payment, storno or void with no receipt open
+        Const ERR_TAX As Integer = 2        ' a sale on a tax level the register does not have
 
         ' Rounding of the register: decimals of prices, quantities, taxes and totals. The till sets
         ' them after CONFIGURE when it works with datprint; otherwise these values stay.
@@ -49,6 +51,8 @@ Namespace sysdrv
                     Return "OK"
                 Case ERR_NOBON
                     Return "Nu exista bon deschis"
+                Case ERR_TAX
+                    Return "Nivel TVA inexistent"
                 Case Else
                     Return "Eroare necunoscuta"
             End Select
@@ -67,6 +71,7 @@ Namespace sysdrv
         End Function
 
         Public Function SALE(ByVal CPLU As String, ByVal NUM As Integer, ByVal NTVA As Integer, ByVal NPRET As Double, ByVal NCANTITATE As Double) As Integer
+            If NTVA < 1 Or NTVA > MAXTAX Then Return ERR_TAX
             Dim nValoare As Double = Valoare(NPRET, NCANTITATE)
             bon.AppendLine(Linie(CPLU, NUM, NTVA, NPRET, NCANTITATE, nValoare))
             nTotal += nValoare

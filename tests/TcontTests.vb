@@ -48,7 +48,7 @@ Public Class TcontTests
         Assert.AreEqual(4, o.TANKOLAS(1, 1))   ' already past 150
     End Sub
 
-    <TestCase(1, "0125", "001050", "001312")>
+    <TestCase(1, "1250", "001050", "001312")>
     <TestCase(2, "21250", "2105000", "3131250")>
     Public Sub FillEncoding(ver As Short, price As String, cant As String, totpay As String)
         Dim o As New OSIM(ver, "01")

@@ -270,10 +270,10 @@ Public Class OSIM
                 Dim LSSDENS As String
                 If VERZIO = 1 Then
 
-                    ' Version 1: CANT has two implied decimals and the price one, e.g. "001234" is
-                    ' 12.34 and "0125" is 12.5.
+                    ' Version 1: CANT has two implied decimals and the price three, as the till
+                    ' sends it, e.g. "001234" is 12.34 and "5490" is 5.49.
                     SCANT = CInt(CANT) / 100
-                    SDENS = Convert.ToInt16(PISTPRET(PISZTOLY - 1)) / 10
+                    SDENS = Convert.ToInt16(PISTPRET(PISZTOLY - 1)) / 1000
 
                 Else
 
@@ -312,7 +312,7 @@ Public Class OSIM
                 If VERZIO = 1 Then
 
                     'változók előállítása
-                    TEMP1 = Math.Truncate(PRICE * 10)
+                    TEMP1 = Math.Truncate(PRICE * 100)
                     LIQUANT = Math.Truncate(LDVARC * 100)
 
                     'mennyiség formátumra hozása

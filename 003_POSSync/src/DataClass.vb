@@ -350,6 +350,7 @@ Public Class DataClass
                         " Daca a fost o sincronizare reusita anterior veti lucra cu datele primite cu sincronizarea respectiva.", MsgBoxStyle.Exclamation)
             End If
             oLog.WriteLog("GlobalTransfer", weex)
+            Throw
         Catch e As Exception
             oLog.WriteLog("GlobalTransfer", e)
         End Try
@@ -392,14 +393,14 @@ Public Class DataClass
             DT2 = DataCL.CSV_TO_TABLE(csvPath + "\crmstocata.csv", ";")
             'Calculam pentru toate procentele TVA
             Dim NR As Integer = DT2.Rows.Count
-            For I = 0 To NR - 1
+            For I As Integer = 0 To NR - 1
                 DT2.Rows(I)("ptva") = (Val(DT2.Rows(I)("ptva")) * 100).ToString
             Next
             DSGlobalTemp.Tables.Add(DT2)
 
             DT3 = DataCL.CSV_TO_TABLE(csvPath + "\crmstoc.csv", ";")
             NR = DT3.Rows.Count
-            For I = 0 To NR - 1
+            For I As Integer = 0 To NR - 1
                 DT3.Rows(I)("ptva") = (Val(DT3.Rows(I)("ptva")) * 100).ToString
             Next
             DSGlobalTemp.Tables.Add(DT3)

@@ -299,6 +299,7 @@ Partial Public Class POSForm
                             ' A pending discount is applied to the receipt once, then the flag is
                             ' cleared.
                             If Discount Then
+                                SelectedClientCod = comparam
                                 DataCL.AplicaDiscount(comparam)
                                 ListRefresh()
                                 Discount = False

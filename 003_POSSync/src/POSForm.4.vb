@@ -187,7 +187,7 @@ Partial Public Class POSForm
                     If (TblSync.Rows(i)("index") = sMsto_cod) Then
                         If My.Settings.bImpType Then
                             Dim csir As String = CStr(TblSync.Rows(i)("descriere"))
-                            Dim unitcode As Integer = CInt(ECR.GET_ECR_UNITCOD(False, TblSync.Rows(i)("p_tva").ToString))
+                            Dim unitcode As Integer = CInt(ECR.GET_ECR_UNITCOD(False, TblSync.Rows(i)("um").ToString))
                             Dim LineNo As Integer = 1
 
                             Dim ctva As Integer

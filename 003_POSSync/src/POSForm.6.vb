@@ -258,9 +258,17 @@ Partial Public Class POSForm
                         ' The payment is already queued, so the normal Pay below is skipped.
                         addcont = True
 
+                    Else
+                        ' The register closes the printed part with the chosen payment.
+                        Select Case AlegAchitForm.modalitateAleasa
+                            Case "2" : ECR.PAYCHECK(DataCL.pnImpTotal, "0")
+                            Case "3" : ECR.PAYCARD(DataCL.pnImpTotal, "0")
+                            Case Else : ECR.PAYCASH(DataCL.pnImpTotal)
+                        End Select
                     End If
                     myTextWriter.WriteLine(AlegAchitForm.modalitateAleasa.ToString & ";" & DataCL.pnImpTotal.ToString & ";")
-                    DataCL.pnImpTotal = 0
+                    ' With datprint the total is kept until the receipt is printed, for the daily report.
+                    If Not Bdatprint Then DataCL.pnImpTotal = 0
 
                     Try
                         ECR.ExitCriticalSection()

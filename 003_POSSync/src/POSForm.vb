@@ -97,6 +97,10 @@ Partial Public Class POSForm
 
     Private Sub POSForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Pbuttons = New Button() {sb1, sb2, sb3, sb4, sb5, sb6, sb7, sb8, sb9, sb10, sb11, sb12}
+        ' The catalogue buttons are black: their captions are written in white.
+        For Each btn As Button In New Button() {b1, b2, b3, b4, b5, b6, b7, b8, b9, b10, b11, b12, sb1, sb2, sb3, sb4, sb5, sb6, sb7, sb8, sb9, sb10, sb11, sb12}
+            btn.ForeColor = Color.White
+        Next
         If My.Settings.bCantarDigital Then oCantarDigital = New DS788.DS788(My.Settings.cPORTCANTAR)
         ' Both rows start at the catalogue's root, its first row.
         Try

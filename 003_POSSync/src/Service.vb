@@ -19,7 +19,7 @@ Public Module Service
     ' Obiecte
     Public DataCL As New DataClass
     Public ECR As sgECR
-    Public ECRdp As sgdatprint.sgdatprint
+    Public ECRdp As New sgdatprint.sgdatprint
     Public Bdatprint As Boolean = My.Computer.FileSystem.FileExists(ProgramFolder() & "\datprint")
     Public SYS As New brivinia.BriviNiaAgentApi(My.Settings.WSDL)
     Public TCONT As Tcont.Tfunc
@@ -127,6 +127,10 @@ End Class
 ''' </summary>
 Public Class ConfigSettings
     Public Sub SaveSettings()
+        ' Mono writes a setting that was never assigned as an empty value, so each is assigned first.
+        For Each v As System.Configuration.SettingsPropertyValue In My.Settings.PropertyValues
+            v.PropertyValue = v.PropertyValue
+        Next
         My.Settings.Save()
     End Sub
 End Class

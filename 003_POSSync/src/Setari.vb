@@ -154,7 +154,7 @@ Public Class Setari
     End Sub
 
     Private Sub Setari_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ServFRM.Show()
+        If Not ServFRM.IsDisposed Then ServFRM.Show()
     End Sub
 
     Private Sub Setari_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -210,7 +210,7 @@ Public Class Setari
         Try
             ' The updater is looked up in the current working directory, not the executable's
             ' folder.
-            Dim updateDownloaderPath As String = IO.Directory.GetCurrentDirectory() & "\UpdateDownloader.exe"
+            Dim updateDownloaderPath As String = IO.Path.Combine(IO.Directory.GetCurrentDirectory(), "UpdateDownloader.exe")
             If (IO.File.Exists(updateDownloaderPath)) Then
                 ' do nothing
             Else

@@ -37,6 +37,10 @@ Public Class serviceform
         BonDepunere.Enabled = False
         SincronizareMenu.Enabled = False
         SetariFRM.ShowDialog()
+        ' Save and update close every form from inside the dialog; Mono then posts the main loop's quit
+        ' to the closed main form, where it is lost, so it is posted again without one (icon hidden as
+        ' Iesire does).
+        If ServFRM.IsDisposed Then MyICON.Visible = False : My.Application.ApplicationContext.MainForm = Nothing : Application.Exit() : Return
         ServFRM.MyICON.Visible = True
         ServFRM.Show()
         LansareMenu.Enabled = True
@@ -82,6 +86,8 @@ Public Class serviceform
 #Region "Syncronizare tabele"
 
     Private Sub SyncWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles SyncWorker.DoWork
+        ' Under Mono the icons and the sales screen answer only on the thread that made them.
+        If Me.InvokeRequired Then Me.Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf SyncWorker_DoWork), sender, e) : Return
 
         If My.Settings.Online Or bForceSyncThreadWork Then
             bForceSyncThreadWork = False
@@ -119,7 +125,7 @@ Public Class serviceform
             Try
 
                 If DataCL.BuildDataSet(My.Settings.import_path.Trim, DSGlobalTemp) Then
-
+                    DSGlobal = DSGlobalTemp
                 End If
 
             Catch ex As Exception
@@ -212,6 +218,7 @@ Public Class serviceform
     End Sub
 
     Private Sub SendWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles SendWorker.DoWork
+        If Me.InvokeRequired Then Me.Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf SendWorker_DoWork), sender, e) : Return
 
         If My.Settings.depOnline Or bForceSendThreadWork Then
             bForceSendThreadWork = False

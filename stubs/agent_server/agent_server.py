@@ -7,7 +7,8 @@
 #                                            built from the tables in tables/*.csv
 #   DepunereBonCSV(cPachetCSV)   -> Integer  stores the receipt package as received/<n>.bon, returns n
 #   ConfirmareBord(lBord_cod)    -> Boolean  True when received/<n>.bon is stored
-# Usage: python3 agent_server.py [port]   (default 8090, listens on 127.0.0.1, POST on any path)
+# Usage: python3 agent_server.py [port] [folder]   (default 8090, listens on 127.0.0.1, POST on any
+# path; folder holds tables/ and received/, default the folder of this script)
 #
 # tables/<name>.csv (';'-separated): line 1 the column names, line 2 the field kinds
 # (I integer, C text, N<d> number with d decimals), then the rows. <name> is the table name
@@ -168,4 +169,6 @@ class Handler(BaseHTTPRequestHandler):
 
 if __name__ == "__main__":
     port = int(sys.argv[1]) if len(sys.argv) > 1 else 8090
+    if len(sys.argv) > 2:
+        TABLES, RECEIVED = os.path.join(sys.argv[2], "tables"), os.path.join(sys.argv[2], "received")
     ThreadingHTTPServer(("127.0.0.1", port), Handler).serve_forever()

@@ -30,14 +30,14 @@ Namespace My
             Else
                 ECR = New sgECR(False)
             End If
-            If Bdatprint Then ECRdp = New sgdatprint.sgdatprint
 
             If My.Settings.tcexist Then
                 TCONT = New Tcont.Tfunc(CShort(My.Settings.versiune), My.Settings.tcport.Trim, My.Settings.simulare)
                 TCCREATED = True
-                DataCL.InitPOMPE(cWorkingDir & "\Dispenser.cfg")
-                DataCL.TCONTSETPRET()
             End If
+            ' The dispenser settings window reads the pumps' products also when no controller is used.
+            DataCL.InitPOMPE(cWorkingDir & "\Dispenser.cfg")
+            DataCL.TCONTSETPRET()
 
             DataCL.InitPOS()
             TblSync = DataCL.CSV_TO_TABLE(cWorkingDir & "\sync.csv", ";")

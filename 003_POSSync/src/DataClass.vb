@@ -486,7 +486,7 @@ Public Class DataClass
         ServFRM.SyncIcon.Visible = True
         cWorkingDir = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
         cWorkingDir = cWorkingDir.Substring(6)
-        If My.Computer.FileSystem.FileExists((cWorkingDir + "\modpreta")) Then
+        If My.Computer.FileSystem.FileExists(IO.Path.Combine(cWorkingDir, "modpreta")) Then
             ModPretA = True
         End If
         ' In aceasta faza  afisam camp ptr serie ,numar casier CASS ,casa ?

@@ -5,7 +5,6 @@ Imports System.Drawing.FontFamily
 Imports telbeRa
 Imports Microsoft.Win32
 Imports System.Math
-Imports System.String
 Imports telbeRa.Log
 
 Partial Public Class POSForm

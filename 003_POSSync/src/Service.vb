@@ -20,7 +20,7 @@ Public Module Service
     Public DataCL As New DataClass
     Public ECR As sgECR
     Public ECRdp As New sgdatprint.sgdatprint
-    Public Bdatprint As Boolean = My.Computer.FileSystem.FileExists(ProgramFolder() & "\datprint")
+    Public Bdatprint As Boolean = My.Computer.FileSystem.FileExists(IO.Path.Combine(ProgramFolder(), "datprint"))
     Public SYS As New brivinia.BriviNiaAgentApi(My.Settings.WSDL)
     Public TCONT As Tcont.Tfunc
     Public TCCREATED As Boolean = False

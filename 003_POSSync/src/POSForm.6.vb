@@ -471,13 +471,6 @@ Partial Public Class POSForm
         CType(sender, PictureBox).BackColor = Color.Gold
     End Sub
 
-    ''' <summary>
-    ''' The picture buttons are Gold only while pressed.
-    ''' </summary>
-    Private Sub PictureBtn_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AnulareBtn.MouseUp, DeleteBtn.MouseUp, ModifCant.MouseUp, Logout.MouseUp
-        CType(sender, PictureBox).BackColor = Color.AliceBlue
-    End Sub
-
     Private Sub AnulareBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnulareBtn.Click
         ' Resets the scale display before the receipt is cancelled.
         SetBtnScale("0.000kg")

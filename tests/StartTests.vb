@@ -385,4 +385,49 @@ Public Class StartTests
         Restart()
     End Sub
 
+    ' Iesire from the sales screen, inside the PIN window that the start opens: both windows close,
+    ' their loops end and the start goes on to the main loop.
+    <Test, Order(14)> Public Sub IesireFromTheSalesScreenEndsEveryLoop()
+        Dim w As serviceform = Service.ServFRM
+        Dim stage As Integer = 0
+        ' A loop left waiting would never return: after 5 s the PIN window's loop is handed a hidden
+        ' window in its place, and a quit.
+        Dim watch As New Timer With {.Interval = 5000}
+        AddHandler watch.Tick, Sub()
+                                   watch.Stop()
+                                   stage = -1
+                                   Dim hidden As New Form
+                                   Dim created As IntPtr = hidden.Handle
+                                   CType(GetType(Form).GetField("context", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Service.LoginFRM), ApplicationContext).MainForm = hidden
+                                   Application.Exit()
+                               End Sub
+        Service.ECR = New ECRRPCServer
+        DirectCast(Service.ECR, ECRRPCServer).StartServer()
+        Dialogs.Answer(Sub() w.Show(),
+            Sub(f)
+                If f Is Service.LoginFRM And stage = 0 Then
+                    stage = 1
+                    f.BeginInvoke(Sub()
+                                      For n As Integer = 1 To 4
+                                          Service.LoginFRM._1.PerformClick()
+                                      Next
+                                      Service.LoginFRM.LoginOK.PerformClick()
+                                  End Sub)
+                ElseIf f Is Service.POSFRM And stage = 1 Then
+                    stage = 2
+                    f.BeginInvoke(Sub()
+                                      watch.Start()
+                                      w.IesireMenu.PerformClick()
+                                  End Sub)
+                End If
+            End Sub)
+        watch.Dispose()
+        Assert.AreEqual(2, stage)
+        Assert.IsFalse(Service.POSFRM.Visible Or Service.LoginFRM.Visible)
+        Assert.IsTrue(w.IsDisposed)
+        Assert.IsFalse(Listens(5050))
+        Service.LoginFRM = New Login
+        Restart()
+    End Sub
+
 End Class

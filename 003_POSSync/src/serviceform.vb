@@ -23,7 +23,13 @@ Public Class serviceform
             End If
 
         End If
+        ' Under Mono, Application.Exit disposes the windows open modally (PIN window, sales screen)
+        ' inside their loops, and its one quit ends one loop: they are closed first, and one more quit
+        ' is posted for each of their loops.
+        Dim modal() As Form = Application.OpenForms.Cast(Of Form).Where(Function(w) w.Modal).ToArray
+        For Each f As Form In modal : f.Close() : Next
         Application.Exit()
+        For Each f As Form In modal : Application.Exit() : Next
     End Sub
 
 
@@ -321,6 +327,9 @@ Public Class serviceform
             ServerWorker.RunWorkerAsync()
 
             LoginFRM.ShowDialog()
+            ' Iesire from the PIN window closed this window while it loads: Mono would then show it
+            ' minimized, which needs its handle.
+            If IsDisposed Then WindowState = FormWindowState.Normal
         End If
     End Sub
 

@@ -41,7 +41,7 @@ Public Class DataClassTests
         Return head & Int4(head.Length + 4) & body
     End Function
 
-    <Test> Public Sub BuildCsvDecodesTheServerStream()
+    <Test, SetCulture("ro-RO")> Public Sub BuildCsvDecodesTheServerStream()
         Service.DataCL.BuildCSV(Stream("crmstoc"), dir & "\")
         Assert.AreEqual({"cod;den;pret", "7;PAINE;12.5"}, File.ReadAllLines(dir & "/crmstoc.csv"))
         Assert.Throws(Of InvalidDataException)(Sub() Service.DataCL.BuildCSV(Stream("../evil"), dir & "\"))
@@ -91,6 +91,10 @@ Public Class EcrRpcTests
             Dim d As Date
             Assert.AreEqual(0, client.GET_ECR_DATETIME(True, d))
             Assert.AreEqual(Date.Today, d.Date)
+            ' A setting read, written and read again.
+            Assert.AreEqual(2, client.NDECPOSNUMDISP)
+            client.NDECPOSNUMDISP = 3
+            Assert.AreEqual(3, client.NDECPOSNUMDISP)
         Finally
             server.StopServer()
         End Try

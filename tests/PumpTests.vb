@@ -100,8 +100,9 @@ Public Class PumpTests
                 STcForm.PRGPROD3.Text = "04"
                 STcForm.BTNSETPROD.PerformClick()
                 STcForm.pret1.Text = "4.99"
+                STcForm.pret3.Text = "1.001"
                 Raise(STcForm.BTNSETPRET, "OnClick")
-                sentPret = Service.TCONT.TCONTSIM.AOSIM(0).PISTPRET(0)
+                sentPret = Service.TCONT.TCONTSIM.AOSIM(0).PISTPRET(0) & " " & Service.TCONT.TCONTSIM.AOSIM(0).PISTPRET(2)
                 STcForm.pret2.Text = "5.09"
                 STcForm.Close()
             End Sub)
@@ -113,9 +114,9 @@ Public Class PumpTests
         Assert.AreEqual("01;02;04;00;00;00", File.ReadAllLines(cfg)(2))
         Assert.AreEqual("04", Service.TCONT.TCONTSIM.AOSIM(1).PISTPROD(2))
         ' Prices go out as thousandths: with the button, and all of them on close.
-        Assert.AreEqual("4990", sentPret)
+        Assert.AreEqual("4990 1001", sentPret)
         Assert.AreEqual(5.09, s.Dpret2)
-        Assert.AreEqual("5090", Service.TCONT.TCONTSIM.AOSIM(0).PISTPRET(1))
+        Assert.AreEqual({"5090", "1001"}, {Service.TCONT.TCONTSIM.AOSIM(0).PISTPRET(1), Service.TCONT.TCONTSIM.AOSIM(0).PISTPRET(2)})
     End Sub
 
     <Test> Public Sub PumpButtonsShowTheDispensersOnEachTick()
@@ -148,6 +149,24 @@ Public Class PumpTests
         Assert.AreEqual(0, TblSync.Rows.Count)
         Assert.AreEqual("B", o.STAGE)
         Assert.AreEqual(Drawing.Color.Blue, POSFRM.ST1.BackColor)
+        ' A payment the controller keeps refusing (the pump was freed meanwhile) ends the close.
+        Fill(1)
+        Raise(POSFRM.TimerTCONT, "OnTick")
+        POSFRM.ST1.PerformClick()
+        Service.TCONT.Tfree(Global.POSSync.My.MySettings.Default.CashrId, "01")
+        POSFRM.btnInchidere.PerformClick()
+        Assert.AreEqual(0, TblSync.Rows.Count)
+        Assert.AreEqual(Drawing.Color.Green, POSFRM.ST1.BackColor)
+        Assert.IsTrue(POSFRM.TimerTCONT.Enabled)
+    End Sub
+
+    <Test> Public Sub APumpReservedByAnotherTillIsLeftAlone()
+        Fill(1)
+        Raise(POSFRM.TimerTCONT, "OnTick")
+        Service.TCONT.TReserve("9", "01")
+        POSFRM.ST1.PerformClick()
+        Assert.AreEqual(0, TblSync.Rows.Count)
+        Assert.IsTrue(POSFRM.TimerTCONT.Enabled)
     End Sub
 
     <Test> Public Sub DeletingTheFuelLineFreesThePump()

@@ -161,8 +161,22 @@ Public Class SalesTests
         Click(F.CLeft)
         Assert.AreEqual("CARBURANTI", F.b1.Text)
         Click(F.b2)
+        ' Paging after a barcode lookup counts the rows shown: MAGAZIN's 5 products, 14 categories.
+        Scan("5941234000013")
+        Click(F.PCRight)
+        Scan("123")
+        Click(F.CRight)
+        Assert.AreEqual({"APA MINERALA 2L", "RAFT 03"}, {F.sb1.Text, F.b1.Text})
+        Click(F.CLeft)
+        Service.TblSync.Rows.Clear()
         ' The quantity dialog, the scale's weight, then a manual retail price (modpreta).
         Click(F.sb1, "3")
+        ' Enter in the quantity dialog reads the entry as OK does: a card reader's frame, a zero.
+        Dialogs.Answer(Sub() F.sb1.PerformClick(), Sub(frm)
+                                                       Dim inp As INPUT = frm
+                                                       inp.NewCantitate.Text = "%0?"
+                                                       Raise(inp.NewCantitate, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                   End Sub)
         File.WriteAllText(Exe & "/COM1.txt", "0.750")
         Click(F.btnScale)
         Assert.AreEqual("0.750kg", F.btnScale.Text)
@@ -173,7 +187,14 @@ Public Class SalesTests
         Assert.IsTrue(F.CHBIntPretA.Checked)
         Click(F.sb2, "2", "8.5")
         Assert.IsFalse(F.CHBIntPretA.Checked)
-        Assert.AreEqual({"APA MINERALA 2L 3.0000 x 3.50", "BRANZA VACI 0.7500 x 24.50", "CAFEA 100G 2.0000 x 8.50"}, Lines())
+        Assert.AreEqual({"APA MINERALA 2L 3.0000 x 3.50", "APA MINERALA 2L 1.0000 x 3.50", "BRANZA VACI 0.7500 x 24.50", "CAFEA 100G 2.0000 x 8.50"}, Lines())
+        ' A category listed before its parent: BACK goes up one level only.
+        Dim r As DataRow = Service.DSGlobal.Tables(1).NewRow
+        r.ItemArray = {"6", "5", "1", "0", "SIROP", "0"}
+        Service.DSGlobal.Tables(1).Rows.InsertAt(r, 1)
+        Service.pnparent = 6
+        Click(F.BackBtn)
+        Assert.AreEqual("SIROP", F.sb1.Text)
     End Sub
 
     <Test> Public Sub ChangesDeletesAndCancels()
@@ -209,6 +230,10 @@ Public Class SalesTests
                                                         Dim t As FormTicheteMasa = frm
                                                         t.SCalculator1.buttonClick(2, 0, "")
                                                         t.SButton1.PerformClick()
+                                                        ' Back in focus, auto-fill on a voucher of 10 finds 3.40 still due: none added.
+                                                        Raise(t, "OnActivated", EventArgs.Empty)
+                                                        t.SCheckBox1.Checked = True
+                                                        t.SButton2.PerformClick()
                                                         t.SButton21.PerformClick()
                                                     End Sub)
         Assert.AreEqual({"10", "22", "-8.6"}, {F.lblIncasatCEC.Text, F.lblTotalIncasat.Text, F.lblRest.Text})
@@ -226,6 +251,10 @@ Public Class SalesTests
 
     <Test> Public Sub FindsClientsAndCards()
         Scan("5941234000013")
+        ' A card table past 32767 rows.
+        For n As Integer = 1 To 32768
+            Service.DSGlobal.Tables(Service.DSGlobal.Tables.Count - 1).Rows.Add("x" & n, "0", "")
+        Next
         ' A client with discount by the scanner's Enter; its card comes with it.
         Click(F._ClientFidel)
         Assert.AreEqual(Drawing.Color.Gold, F._ClientFidel.BackColor)
@@ -278,6 +307,14 @@ Public Class SalesTests
         Assert.AreEqual({"102;9.90;1.58;19;1.0000;0~", "3;20;"}, bon.Skip(1).ToArray)
         StringAssert.Contains("STORNO linia 1" & vbLf & "APA MINERALA 2L  1.000 BUC x 3.50 = -3.50  TVA 1" & vbLf & "CARD  20.00" & vbLf & "TOTAL  9.90" & vbLf & "REST  10.10", Printed("ecr_receipts.txt").Substring(ecrBefore).Replace(vbCr, ""))
         Assert.AreEqual("9.9", Service.TblZrap.Rows(1)("valoare"))
+        ' A payment the register refuses (its receipt was voided): the sale stays on the screen.
+        Scan("5941234000013")
+        Service.ECR.RECEIPTVOID()
+        Dialogs.Answer(Sub() F.btnInchidere.PerformClick())
+        Assert.AreEqual({"APA MINERALA 2L 1.0000 x 3.50"}, Lines())
+        Assert.AreEqual(2, Service.TblZrap.Rows.Count)
+        Service.TblSync.Rows.Clear()
+        Service.DataCL.pnImpTotal = 0
         ' A line the register refuses (VAT 24, tax level 5 of a register with 4): the receipt is
         ' closed with the lines before it, paid as chosen; the line stays for a new receipt.
         S.bImpType = False

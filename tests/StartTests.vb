@@ -120,9 +120,10 @@ Public Class StartTests
         Return Dialogs.Answer(Sub() app.GetType.GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, {Nothing, Nothing}))
     End Function
 
-    ' A PIN typed on the login keypad, then ENTER. The sales screen that opens is activated, as a
-    ' window manager does, its cashier read, and closed; then the login is closed too.
-    Private Shared Function Login(ByVal pin As String, ByRef cashier As String) As List(Of String)
+    ' A PIN typed on the login keypad, then ENTER (or on a keyboard, then Enter). The sales screen
+    ' that opens is activated, as a window manager does, its cashier read, and closed; then the
+    ' login is closed too.
+    Private Shared Function Login(ByVal pin As String, ByRef cashier As String, Optional ByVal keyboard As Boolean = False) As List(Of String)
         Dim typed As Boolean = False
         Dim name As String = Nothing
         Dim said As List(Of String) = Dialogs.Answer(Sub() Service.LoginFRM.ShowDialog(),
@@ -136,6 +137,12 @@ Public Class StartTests
                 ElseIf Not typed Then
                     typed = True
                     f.BeginInvoke(Sub()
+                                      If keyboard Then
+                                          Service.LoginFRM.PinBox.Text = pin
+                                          GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Service.LoginFRM.PinBox, {New KeyPressEventArgs(ChrW(13))})
+                                          If name Is Nothing Then f.Close()
+                                          Return
+                                      End If
                                       For Each c As Char In pin
                                           CType(f.Controls.Find("_" & c, True)(0), Button).PerformClick()
                                       Next
@@ -148,11 +155,13 @@ Public Class StartTests
     End Function
 
     ' The settings window, from the tray menu or opened alone; work runs in it as one of its own
-    ' messages (so that the dialogs it opens can be answered by onOther), then it is closed.
+    ' messages (so that the dialogs it opens can be answered by onOther), then it is closed; an
+    ' exception of the work is thrown here.
     Private Shared Function InSettings(ByVal work As Action, Optional ByVal onOther As Action(Of Form) = Nothing, Optional ByVal viaMenu As Boolean = True) As List(Of String)
         Dim started As Boolean = False
+        Dim failed As Exception = Nothing
         Dim window As Setari = Service.SetariFRM
-        Return Dialogs.Answer(Sub()
+        Dim said As List(Of String) = Dialogs.Answer(Sub()
                                   If viaMenu Then Service.ServFRM.SetariMenu.PerformClick() Else window.ShowDialog()
                               End Sub,
             Sub(f)
@@ -161,11 +170,17 @@ Public Class StartTests
                 ElseIf Not started Then
                     started = True
                     f.BeginInvoke(Sub()
-                                      work()
+                                      Try
+                                          work()
+                                      Catch ex As Exception
+                                          failed = ex
+                                      End Try
                                       If Not window.IsDisposed Then window.Close()
                                   End Sub)
                 End If
             End Sub)
+        If failed IsNot Nothing Then Throw failed
+        Return said
     End Function
 
     ' Mono's file and folder dialogs: the path typed as the file name (when given), then a button.
@@ -227,6 +242,8 @@ Public Class StartTests
         Dim cashier As String = Nothing
         Assert.IsEmpty(Login("2222", cashier))
         Assert.AreEqual("DAN MARIN", cashier)
+        Assert.IsEmpty(Login("1111", cashier, True))
+        Assert.AreEqual("ANA POPA", cashier)
         Assert.AreEqual({"Cod PIN incorect !!! "}, Login("9999", cashier).ToArray)
         Assert.IsNull(cashier)
         Assert.AreEqual({"Logarea in sistem nu este permis pentru acest utilizator ...", "Cod PIN incorect !!! "}, Login("3333", cashier).ToArray)
@@ -299,6 +316,15 @@ Public Class StartTests
         Assert.IsEmpty(InSettings(Sub() Service.SetariFRM.ExportareDatePentruServerToolStripMenuItem.PerformClick(), Sub(f) Choose(f, Nothing, "OK")))
         Assert.AreEqual("9;bon x", File.ReadAllText(stick & "/x.bon"))
         FileAssert.Exists(S.export_path & "/x.bon")
+        ' Again, over the copy there; then cancelled, which copies nothing.
+        File.WriteAllText(S.export_path & "/x.bon", "9;bon y")
+        Service.SetariFRM.dlgFolder.SelectedPath = stick
+        Assert.IsEmpty(InSettings(Sub() Service.SetariFRM.ExportareDatePentruServerToolStripMenuItem.PerformClick(), Sub(f) Choose(f, Nothing, "OK")))
+        Assert.AreEqual("9;bon y", File.ReadAllText(stick & "/x.bon"))
+        File.WriteAllText(S.export_path & "/x.bon", "9;bon z")
+        Service.SetariFRM.dlgFolder.SelectedPath = stick
+        Assert.IsEmpty(InSettings(Sub() Service.SetariFRM.ExportareDatePentruServerToolStripMenuItem.PerformClick(), Sub(f) Choose(f, Nothing, "Cancel")))
+        Assert.AreEqual("9;bon y", File.ReadAllText(stick & "/x.bon"))
     End Sub
 
     <Test, Order(8)> Public Sub SettingsAutoInitLoadsTheServersTablesAgain()

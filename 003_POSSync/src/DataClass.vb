@@ -22,7 +22,7 @@ Public Class DataClass
     Private Sub InitializeComponent()
     End Sub
     Protected Overloads Sub Dispose(ByVal disposing As Boolean)
-        Dispose(disposing)
+        ' Nothing to release: the class holds no disposable fields and has no base to hand on to.
     End Sub
 
     ''' <summary>
@@ -236,7 +236,7 @@ Public Class DataClass
             Next
 
             IO.File.Delete(tableStreamTemp + ".csv")
-            Dim sw As StreamWriter = File.AppendText(tableStreamTemp + ".csv")
+            Using sw As StreamWriter = File.AppendText(tableStreamTemp + ".csv")
             Dim FielName As String
             FielName = ""
             For Fields = 0 To StartFields - 1
@@ -278,7 +278,7 @@ Public Class DataClass
                             Records = Records + 4
                             Dim pNcar As Integer = Val(Right(flNumeric(Fields), 2).Substring(0, 1))
                             Dim pNum As Double = Val(tempField) / Math.Exp(pNcar * Math.Log(10))
-                            tempField = pNum.ToString
+                            tempField = pNum.ToString(Globalization.CultureInfo.InvariantCulture)
 
                     End Select
 
@@ -291,6 +291,7 @@ Public Class DataClass
             sw.Flush()
             sw.Close()
             sw.Dispose()
+            End Using
         Next
     End Sub
 
@@ -731,7 +732,7 @@ Public Class DataClass
         Dim headerstring As String
         headerstring = Nothing
         headerstring += My.Settings.INBORD_COD + ","
-        headerstring += Date.Today.ToShortDateString + Date.Today.ToShortTimeString + ","
+        headerstring += Date.Today.ToShortDateString + Date.Now.ToShortTimeString + ","
         headerstring += SelectedClientCod + ","
         headerstring += ecrBonNr.ToString + ","
         headerstring += My.Settings.cas_cod + ","
@@ -1000,10 +1001,15 @@ Public Class DataClass
 
         pmpstr = "NAK"
         POSFRM.TimerTCONT.Stop()
-        Do While (pmpstr <> "ACK")
+        ' The controller is asked for 3 seconds; a pump it keeps refusing (reserved by another
+        ' till) is left as it is.
+        Dim nTries As Integer = 0
+        Do While (pmpstr <> "ACK") And nTries < 30
+            nTries = nTries + 1
             Threading.Thread.Sleep(100)
             pmpstr = TCONT.TReserve(My.Settings.CashrId.Trim, pmp.Trim)
         Loop
+        If pmpstr <> "ACK" Then POSFRM.TimerTCONT.Start() : Return False
         If (pmpstr = "ACK") Then  ' S-a legat pmp(cu pmp)
             zvx = Nothing
             masurata = Nothing
@@ -1233,10 +1239,15 @@ Public Class DataClass
 
             POSFRM.TimerTCONT.Stop()
             pmpstr = TCONT.Tpay(My.Settings.CashrId, pumpnumar)
-            Do While pmpstr <> "ACK"
+            ' The controller is asked for 3 seconds; a payment it keeps refusing leaves the pump as
+            ' the controller shows it.
+            Dim nTries As Integer = 0
+            Do While pmpstr <> "ACK" And nTries < 6
+                nTries = nTries + 1
                 Threading.Thread.Sleep(500)
                 pmpstr = TCONT.Tpay(My.Settings.CashrId, pumpnumar)
             Loop
+            If pmpstr <> "ACK" Then POSFRM.TimerTCONT.Start() : Return
             btntank.Tag = ""             'Ermite sa reselectezi pmp
             btntank.BackColor = Color.Blue  'Aratam pmp a fost platita!!!!
             btntank.Text = "0"
@@ -1300,16 +1311,16 @@ Public Class DataClass
 
         If TCONT.tverzio = 1 Then
 
-            Dpret(0) = Math.Truncate(My.Settings.Dpret1 * 1000)
-            Dpret(1) = Math.Truncate(My.Settings.Dpret2 * 1000)
-            Dpret(2) = Math.Truncate(My.Settings.Dpret3 * 1000)
-            Dpret(3) = Math.Truncate(My.Settings.Dpret4 * 1000)
-            Dpret(4) = Math.Truncate(My.Settings.Dpret5 * 1000)
-            Dpret(5) = Math.Truncate(My.Settings.Dpret6 * 1000)
-            Dpret(6) = Math.Truncate(My.Settings.Dpret7 * 1000)
-            Dpret(7) = Math.Truncate(My.Settings.Dpret8 * 1000)
-            Dpret(8) = Math.Truncate(My.Settings.Dpret9 * 1000)
-            Dpret(9) = Math.Truncate(My.Settings.Dpret10 * 1000)
+            Dpret(0) = Math.Truncate(Math.Round(My.Settings.Dpret1 * 1000, 6))
+            Dpret(1) = Math.Truncate(Math.Round(My.Settings.Dpret2 * 1000, 6))
+            Dpret(2) = Math.Truncate(Math.Round(My.Settings.Dpret3 * 1000, 6))
+            Dpret(3) = Math.Truncate(Math.Round(My.Settings.Dpret4 * 1000, 6))
+            Dpret(4) = Math.Truncate(Math.Round(My.Settings.Dpret5 * 1000, 6))
+            Dpret(5) = Math.Truncate(Math.Round(My.Settings.Dpret6 * 1000, 6))
+            Dpret(6) = Math.Truncate(Math.Round(My.Settings.Dpret7 * 1000, 6))
+            Dpret(7) = Math.Truncate(Math.Round(My.Settings.Dpret8 * 1000, 6))
+            Dpret(8) = Math.Truncate(Math.Round(My.Settings.Dpret9 * 1000, 6))
+            Dpret(9) = Math.Truncate(Math.Round(My.Settings.Dpret10 * 1000, 6))
 
 
             retVal = TCONT.CONVINTNR(Dpret(0), 4)  'DPRET primul FIX ! 
@@ -1356,7 +1367,7 @@ Public Class DataClass
                     Pozima(irr) = Dpret(irr).ToString.Trim    'Zerouriinaintea pretului maxim cu virg 
                 End If
                 Dpret4B(irr) = 4 - Dpretmz(irr)   ' Zerouri dupa virgula
-                Splus(irr) = TCONT.CONVINTNR((Math.Truncate((DpretD(irr) * 10 ^ Dpret4B(irr)))), Dpret4B(irr))
+                Splus(irr) = TCONT.CONVINTNR((Math.Truncate(Math.Round(DpretD(irr) * 10 ^ Dpret4B(irr), 6))), Dpret4B(irr))
             Next irr
             retVal = Dpretmz(0).ToString.Trim.Substring(0, 1) & Pozima(0) & Splus(0)
             For PozitieVirg = 2 To 10

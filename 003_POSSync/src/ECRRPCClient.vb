@@ -61,9 +61,10 @@ Public Class ECRRPCClient
         End Get
         Set(ByVal Value As Integer)
             ' The response is ignored and every exception is swallowed, so a failed write gives no
-            ' sign. The cached field is left as it was, so a later read returns any value cached
-            ' before this write.
+            ' sign. The cached field is cleared, so a later read asks the server for the value it
+            ' holds.
             Try
+                _MAXTAX = -1
                 client.MethodName = "ECR._SET_MAXTAX"
                 client.Params.Clear()
 
@@ -101,6 +102,7 @@ Public Class ECRRPCClient
         End Get
         Set(ByVal Value As Integer)
             Try
+                _NDECPOSNUMDISP = -1
                 client.MethodName = "ECR._SET_NDECPOSNUMDISP"
                 client.Params.Clear()
 
@@ -138,6 +140,7 @@ Public Class ECRRPCClient
         End Get
         Set(ByVal Value As Integer)
             Try
+                _NDECPOSNUMROUND = -1
                 client.MethodName = "ECR._SET_NDECPOSNUMROUND"
                 client.Params.Clear()
 
@@ -175,6 +178,7 @@ Public Class ECRRPCClient
         End Get
         Set(ByVal Value As Integer)
             Try
+                _NDECROT05 = -1
                 client.MethodName = "ECR._SET_NDECROT05"
                 client.Params.Clear()
 
@@ -212,6 +216,7 @@ Public Class ECRRPCClient
         End Get
         Set(ByVal Value As Integer)
             Try
+                _NDECROTCANT = -1
                 client.MethodName = "ECR._SET_NDECROTCANT"
                 client.Params.Clear()
 
@@ -249,6 +254,7 @@ Public Class ECRRPCClient
         End Get
         Set(ByVal Value As Integer)
             Try
+                _NDECROTTAX = -1
                 client.MethodName = "ECR._SET_NDECROTTAX"
                 client.Params.Clear()
 
@@ -286,6 +292,7 @@ Public Class ECRRPCClient
         End Get
         Set(ByVal Value As Integer)
             Try
+                _NDECROTTOT = -1
                 client.MethodName = "ECR._SET_NDECROTTOT"
                 client.Params.Clear()
 

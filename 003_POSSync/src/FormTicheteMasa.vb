@@ -384,9 +384,8 @@ Public Class FormTicheteMasa
     End Sub
 
     Private Sub FormTicheteMasa_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        ' Only the shown totals are cleared here. The counts in valoareCantitate are kept, and the
-        ' next button press recomputes the sum from them.
-        sumaValorilor = 0
+        ' Only the shown totals are cleared here. The counts in valoareCantitate and their sum in
+        ' sumaValorilor are kept, and the next button press recomputes the sum from them.
         butonApasat = 0
         SLabel1.Text = ""
         SLabel2.Text = ""

@@ -99,13 +99,12 @@ Partial Public Class INPUT
     End Sub
 
     ''' <summary>
-    ''' Unlike OK, Enter keeps "%" and "?" and only replaces an empty entry with "1". "0" is
-    ''' returned as typed.
+    ''' Like OK, Enter drops "%" and "?" and replaces an entry that reads as zero with "1".
     ''' </summary>
     Private Sub CodClient_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NewCantitate.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
-            newCant = NewCantitate.Text
-            If newCant.Length = 0 Then
+            newCant = NewCantitate.Text.Replace("%", "").Replace("?", "")
+            If Val(newCant) = 0 Then
                 newCant = "1"
             End If
             Me.Close()

@@ -21,7 +21,7 @@ Public Class Login
         ' Each key adds its digit to the shared PIN buffer and enables ENTER.
         Service.Pintest = Pintest + "1"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -29,7 +29,7 @@ Public Class Login
     Private Sub _2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _2.Click
         Service.Pintest = Pintest + "2"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -37,7 +37,7 @@ Public Class Login
     Private Sub _3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _3.Click
         Service.Pintest = Pintest + "3"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -45,7 +45,7 @@ Public Class Login
     Private Sub _4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _4.Click
         Service.Pintest = Pintest + "4"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -53,7 +53,7 @@ Public Class Login
     Private Sub _5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _5.Click
         Service.Pintest = Pintest + "5"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -61,7 +61,7 @@ Public Class Login
     Private Sub _6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _6.Click
         Service.Pintest = Pintest + "6"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -69,7 +69,7 @@ Public Class Login
     Private Sub _7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _7.Click
         Service.Pintest = Pintest + "7"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -78,7 +78,7 @@ Public Class Login
         Service.Pintest = Pintest + "8"
         Me.PIN.Text = Me.PIN.Text + "*"
 
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -87,7 +87,7 @@ Public Class Login
         Service.Pintest = Pintest + "9"
         Me.PIN.Text = Me.PIN.Text + "*"
 
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -95,7 +95,7 @@ Public Class Login
     Private Sub _0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _0.Click
         Service.Pintest = Pintest + "0"
         Me.PIN.Text = Me.PIN.Text + "*"
-        Me.PinBox.Text = Me.PIN.Text + "*"
+        Me.PinBox.Text = Me.PIN.Text
         Me.LoginOK.Enabled = True
         Me.PinBox.Focus()
     End Sub
@@ -167,6 +167,7 @@ Public Class Login
             End If
 
         Catch see As Exception
+            MsgBox(see.Message, MsgBoxStyle.Critical)
             Service.Pintest = ""    ' Reset cod PIN in variabila globala pintes
             Me.PinBox.Text = "" ' Anulare text pin'
             Me.PIN.Text = ""    ' Reset cod PIN pe afisaj
@@ -217,6 +218,11 @@ Public Class Login
 
     Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
 
+    End Sub
+
+    ' A PIN typed on a keyboard ends with Enter, which ENTER's fallback in logg reads.
+    Private Sub PinBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PinBox.KeyPress
+        If e.KeyChar = Chr(Keys.Enter) Then LoginOK_Click(sender, e)
     End Sub
 
     Private Sub PinBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PinBox.TextChanged

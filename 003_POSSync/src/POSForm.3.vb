@@ -155,6 +155,7 @@ Partial Public Class POSForm
         While keres <= maxsor - 1
             If dsGlobal.Tables(1).Rows(keres).Item("cod") = pnparent Then
                 pnparent = dsGlobal.Tables(1).Rows(keres).Item("parent_cod")
+                Exit While
             End If
             keres = keres + 1
         End While
@@ -183,10 +184,9 @@ Partial Public Class POSForm
         tboxBAR.Focus()
     End Sub
     Private Sub PCRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PCRight.Click
-        ' maxsor is a shared field that every lookup in this class also rewrites, so this test
-        ' reads its latest value. Example: maxsor 20 and ppofset 8 leave 12 items, so the offset
-        ' moves to 12.
-        If (maxsor - ppofset) >= 12 Then ppofset = ppofset + 4
+        ' The rows under pnparent are counted again, since every lookup in this class rewrites
+        ' maxsor. Example: 20 rows and ppofset 8 leave 12 items, so the offset moves to 12.
+        If (CatalogRows(pnparent, False).Count - ppofset) >= 12 Then ppofset = ppofset + 4
         Try 
             buildPbuttons(pnparent)
         Catch ex As Exception
@@ -208,7 +208,7 @@ Partial Public Class POSForm
 
     Private Sub CRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CRight.Click
         ' Same 4-step paging as PCRight_Click, but for the category buttons.
-        If (maxsor - ofset) >= 12 Then ofset = ofset + 4
+        If (CatalogRows(nparent, True).Count - ofset) >= 12 Then ofset = ofset + 4
         Try
             buildButtons(nparent)
         Catch ex As Exception
@@ -513,8 +513,7 @@ Partial Public Class POSForm
             If dsGlobal.Tables(3).Rows(i).Item("clie_COD").Trim = clie_cod.Trim Then
                 Dim fidelLastTblIndex As Integer = dsGlobal.Tables.Count - 1
 
-                ' Int16 overflows when the card table has more than 32767 rows.
-                Dim maxCard As Int16 = dsGlobal.Tables(fidelLastTblIndex).Rows.Count
+                Dim maxCard As Integer = dsGlobal.Tables(fidelLastTblIndex).Rows.Count
                 k = 0
                 While k <= maxCard - 1
                     If dsGlobal.Tables(fidelLastTblIndex).Rows(k).Item("card_cod").Trim = dsGlobal.Tables(3).Rows(i).Item("card_cod").Trim Then

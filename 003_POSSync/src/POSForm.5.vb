@@ -80,6 +80,7 @@ Partial Public Class POSForm
                             If TblSync.Rows(X).Item("imprimat") = "F" Then
                                 DataCL.PAYSELECTEDPUMPS(X)
                                 TblSync.Rows(X).Delete()
+                                Y = Y - 1
                             Else
                                 X = X + 1
                             End If
@@ -115,8 +116,8 @@ Partial Public Class POSForm
         End Select
     End Sub
     ''' <summary>
-    ''' Returns False only when fiscal printing fails and the user declines closing without
-    ''' printing.
+    ''' Returns False when fiscal printing fails and the user declines closing without printing,
+    ''' or when the register refuses a payment of the line-by-line receipt.
     ''' </summary>
     Private Function InchidereBon(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCASH As Double, ByVal codCLIENT As String) As Boolean
         Dim bResult As Boolean = True
@@ -151,8 +152,7 @@ Partial Public Class POSForm
                             End Select
                         End If
                     Case True 'Zreport
-                        ' The outcome of this path is not checked, so the method returns True.
-                        ImprimaInchidere(payCARD, payCHECK, payCASH, codCLIENT)
+                        Return ImprimaInchidere(payCARD, payCHECK, payCASH, codCLIENT)
                 End Select
         End Select
         Return True
@@ -259,7 +259,7 @@ Partial Public Class POSForm
         Return True
 
     End Function
-    Private Sub ImprimaInchidere(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCash As Double, ByVal codCLIENT As String)
+    Private Function ImprimaInchidere(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCash As Double, ByVal codCLIENT As String) As Boolean
         Dim bFiscalPay As Boolean = True
         Dim nIndex As Integer = TblBon.Rows.Count
         Dim row As System.Data.DataRow
@@ -334,16 +334,16 @@ Partial Public Class POSForm
             oStreamWriter.WriteLine(sCurrentLine)
         Next yy
         'write pay
-        Pay(payCARD, payCHECK, payCash, oStreamWriter, bFiscalPay)
+        ImprimaInchidere = Pay(payCARD, payCHECK, payCash, oStreamWriter, bFiscalPay)
 
         ' The total is kept for the daily report and then cleared so the next receipt starts from
-        ' zero.
+        ' zero; a refused payment keeps it for the next try.
         nZTotal = DataCL.pnImpTotal
-        DataCL.pnImpTotal = 0
+        If ImprimaInchidere Then DataCL.pnImpTotal = 0
         oStreamWriter.Flush()
         oStreamWriter.Close()
 
-    End Sub
+    End Function
     Private Sub CreateBonNefiscal(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCASH As Double, ByVal codCLIENT As String)
         Dim nIndex As Integer = TblBon.Rows.Count
         Dim row As System.Data.DataRow

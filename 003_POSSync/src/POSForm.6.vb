@@ -107,10 +107,12 @@ Partial Public Class POSForm
                 ' If the lock fails, the receipt number and the TblBon row from above stay in
                 ' place.
                 If Not ECR.EnterCriticalSection Then
+                    myTextWriter.Close()
                     Return False
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message)
+                myTextWriter.Close()
                 Return False
             End Try
             ' Both buffers are global, so they must be cleared or the previous receipt's commands
@@ -270,10 +272,13 @@ Partial Public Class POSForm
                     ' With datprint the total is kept until the receipt is printed, for the daily report.
                     If Not Bdatprint Then DataCL.pnImpTotal = 0
 
+                    ' With datprint the buffered commands are still to be sent, so the lock is kept
+                    ' until the end.
                     Try
-                        ECR.ExitCriticalSection()
+                        If Not Bdatprint Then ECR.ExitCriticalSection()
                     Catch ex As Exception
                         MsgBox(ex.Message)
+                        myTextWriter.Close()
                         Return False
                     End Try
                     ' Without datprint the register was driven directly, so nothing is left to
@@ -451,6 +456,7 @@ Partial Public Class POSForm
                 ECR.ExitCriticalSection()
             Catch ex3 As Exception
             End Try
+            myTextWriter.Close()
             Throw ex
         End Try
 

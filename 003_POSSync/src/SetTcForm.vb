@@ -96,19 +96,20 @@ Public Class SetTcForm
             Exit Sub
         End If
 
-        ' Version 1 sends each price times 1000, truncated, as a 4-wide field; 4.599 becomes 4599.
+        ' Version 1 sends each price times 1000, truncated (after rounding off the binary error of
+        ' the product), as a 4-wide field; 4.599 becomes 4599.
         ' The Short holds at most 32767, so prices must stay below 32.768.
         If TCONT.tverzio = 1 Then
-            pret(0) = Truncate(Convert.ToDouble(pret1.Text.Trim) * 1000)
-            pret(1) = Truncate(Convert.ToDouble(pret2.Text.Trim) * 1000)
-            pret(2) = Truncate(Convert.ToDouble(pret3.Text.Trim) * 1000)
-            pret(3) = Truncate(Convert.ToDouble(pret4.Text.Trim) * 1000)
-            pret(4) = Truncate(Convert.ToDouble(pret5.Text.Trim) * 1000)
-            pret(5) = Truncate(Convert.ToDouble(pret6.Text.Trim) * 1000)
-            pret(6) = Truncate(Convert.ToDouble(pret7.Text.Trim) * 1000)
-            pret(7) = Truncate(Convert.ToDouble(pret8.Text.Trim) * 1000)
-            pret(8) = Truncate(Convert.ToDouble(pret9.Text.Trim) * 1000)
-            pret(9) = Truncate(Convert.ToDouble(pret10.Text.Trim) * 1000)
+            pret(0) = Truncate(Round(Convert.ToDouble(pret1.Text.Trim) * 1000, 6))
+            pret(1) = Truncate(Round(Convert.ToDouble(pret2.Text.Trim) * 1000, 6))
+            pret(2) = Truncate(Round(Convert.ToDouble(pret3.Text.Trim) * 1000, 6))
+            pret(3) = Truncate(Round(Convert.ToDouble(pret4.Text.Trim) * 1000, 6))
+            pret(4) = Truncate(Round(Convert.ToDouble(pret5.Text.Trim) * 1000, 6))
+            pret(5) = Truncate(Round(Convert.ToDouble(pret6.Text.Trim) * 1000, 6))
+            pret(6) = Truncate(Round(Convert.ToDouble(pret7.Text.Trim) * 1000, 6))
+            pret(7) = Truncate(Round(Convert.ToDouble(pret8.Text.Trim) * 1000, 6))
+            pret(8) = Truncate(Round(Convert.ToDouble(pret9.Text.Trim) * 1000, 6))
+            pret(9) = Truncate(Round(Convert.ToDouble(pret10.Text.Trim) * 1000, 6))
             STRVAL = TCONT.CONVINTNR(pret(0), 4)
             ' Prices 2..10 are appended in product order after price 1.
             For DIGOT = 2 To 10
@@ -150,7 +151,7 @@ Public Class SetTcForm
                     STRPRIN(ACE) = pret(ACE).ToString.Trim
                 End If
                 AUXR(ACE) = 4 - STRLENOT(ACE)
-                ZEC(ACE) = TCONT.CONVINTNR(Truncate(ZECD(ACE) * (10 ^ AUXR(ACE))), AUXR(ACE))
+                ZEC(ACE) = TCONT.CONVINTNR(Truncate(Round(ZECD(ACE) * (10 ^ AUXR(ACE)), 6)), AUXR(ACE))
             Next ACE
             ' Only the first character of the digit count is kept.
             STRVAL = STRLENOT(0).ToString.Trim().Chars(0) & STRPRIN(0) & ZEC(0)

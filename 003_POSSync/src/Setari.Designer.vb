@@ -528,13 +528,13 @@ Partial Class Setari
         '
         Me.dlgOpenFile.CheckFileExists = False
         Me.dlgOpenFile.CheckPathExists = False
-        Me.dlgOpenFile.Filter = "Config files (*.cfg)|*.cfg|BriviNia Format files (*.sgf)|*.sgf|All files (*.*)|*.*"""
+        Me.dlgOpenFile.Filter = "Config files (*.cfg)|*.cfg|BriviNia Format files (*.sgf)|*.sgf|All files (*.*)|*.*"
         Me.dlgOpenFile.Title = "Selectaţi fisierul dorit ..."
         '
         'dlgSaveFile
         '
-        Me.dlgSaveFile.DefaultExt = "*.ini"
-        Me.dlgSaveFile.Filter = "(*.ini)|*.ini|All files (*.*)|*.*"""
+        Me.dlgSaveFile.DefaultExt = "ini"
+        Me.dlgSaveFile.Filter = "(*.ini)|*.ini|All files (*.*)|*.*"
         Me.dlgSaveFile.Title = "Introduceţi numele fişierului ..."
         '
         'btnSalvare

@@ -76,7 +76,7 @@ Public Class Setari
         Dim myNewFileTarget As String
         totalFiles = 0
 
-        dlgFolder.ShowDialog()
+        If dlgFolder.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         myPath = dlgFolder.SelectedPath
         ' aici difera importul fata de export
         myFile = System.IO.Directory.GetFiles(My.Settings.export_path, "*.bon")
@@ -86,13 +86,12 @@ Public Class Setari
         For i = 0 To totalFiles - 1
             ' Strips the export folder prefix from the full path, e.g. export_path "C:\exp" and
             ' file "C:\exp\a.bon" give "\a.bon".
-            myNewFileTarget = myFile(i).Substring(My.Settings.export_path.Trim.Length, myFile(i).Length - My.Settings.export_path.Trim.Length)
+            myNewFileTarget = myFile(i).Substring(My.Settings.export_path.Trim.TrimEnd("\"c).Length, myFile(i).Length - My.Settings.export_path.Trim.TrimEnd("\"c).Length)
             ' Rebuilds the name with one leading "\" so it can be appended straight to the chosen
             ' folder.
             myNewFileTarget = "\" & myNewFileTarget.Substring(1, myNewFileTarget.Length - 1)
-            ' File.Copy without the overwrite flag throws if the target already exists, which ends
-            ' the loop for the remaining files.
-            System.IO.File.Copy(myFile(i), myPath & myNewFileTarget)
+            ' A copy already in the target folder is overwritten.
+            System.IO.File.Copy(myFile(i), myPath & myNewFileTarget, True)
         Next
 
         Dim path As String

@@ -252,7 +252,7 @@ Partial Class ZRaportFrm
         'SaveFileDialog1
         '
         Me.SaveFileDialog1.Filter = "BriviNia POS Raport Files (*.rap)|*.rap|Plain Text Files (*.txt)|*.txt|All files " & _
-            "(*.*)|*.*"""
+            "(*.*)|*.*"
         '
         'PrintDialog1
         '

@@ -238,9 +238,7 @@ Public Class ZRaportFrm
 
     Private Sub ToolStripButton3_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles SalvareBTN.Click
         Dim filename As String
-        ' Month and day are not zero-padded, so month 1 with day 12 and month 11 with day 2 give
-        ' the same name.
-        filename = Service.SelectedCasier.ToString + My.Settings.cas_cod + Date.Now.Year.ToString + Date.Now.Month.ToString + Date.Now.Day.ToString
+        filename = Service.SelectedCasier.ToString + My.Settings.cas_cod + Date.Now.ToString("yyyyMMdd")
         SaveFileDialog1.FileName = filename
         SaveFileDialog1.InitialDirectory = My.Settings.export_path
         ' The file is written, and the receipts cleared, only in FileOk. Cancelling the dialog
@@ -254,7 +252,7 @@ Public Class ZRaportFrm
 
     Private Sub ImprimareBTN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImprimareBTN.Click
         Dim filename As String
-        filename = Service.SelectedCasier.ToString + My.Settings.cas_cod + Date.Now.Year.ToString + Date.Now.Month.ToString + Date.Now.Day.ToString
+        filename = Service.SelectedCasier.ToString + My.Settings.cas_cod + Date.Now.ToString("yyyyMMdd")
         SaveFileDialog1.FileName = filename
         SaveFileDialog1.InitialDirectory = My.Settings.export_path
         SaveFileDialog1.ShowDialog()
@@ -277,6 +275,7 @@ Public Class ZRaportFrm
             Ztxt.SaveFile(SaveFileDialog1.FileName, RichTextBoxStreamType.PlainText)
             Call clear()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
         ' CodeBase is a URI, so GetDirectoryName gives a path like "file:\C:\POS". Cutting the
@@ -302,6 +301,7 @@ Public Class ZRaportFrm
             If Service.TblZrap.Rows(i)("casi_cod") = Service.SelectedCasier And Service.TblZrap.Rows(i)("cas_cod") = My.Settings.cas_cod Then
                 Service.TblZrap.Rows(i).Delete()
                 i = i
+                TblRowCount = TblRowCount - 1
             Else
                 i = i + 1
             End If

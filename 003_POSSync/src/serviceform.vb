@@ -359,7 +359,7 @@ Public Class serviceform
             Dim addrList() As System.Net.IPAddress = hostEntry.AddressList
 
             'Aceasta trebuie setat in fucnite de setarile locale
-            Dim ipAd As System.Net.IPAddress = addrList(0)
+            Dim ipAd As System.Net.IPAddress = If(Array.Find(addrList, Function(a) a.AddressFamily = Net.Sockets.AddressFamily.InterNetwork), addrList(0))
             Dim tcpListener As New Net.Sockets.TcpListener(ipAd, iTmp)
             tcpListener.Start()
 
@@ -424,9 +424,10 @@ Public Class serviceform
                     tcpClnt.Close()
                 Catch ex As IO.IOException
 
-                    If tcpClnt.Connected Then
-                        tcpClnt.Close()
-                    End If
+                    tcpClnt.Close()
+                Catch ex As InvalidOperationException
+                    ' The timer started the worker after IsBusy was read.
+                    tcpClnt.Close()
                 End Try
 
             Loop

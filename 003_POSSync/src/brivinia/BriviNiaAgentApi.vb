@@ -229,6 +229,7 @@ Namespace brivinia
             ' call still waiting after that is abandoned by the base protocol rather than left
             ' hanging.
             Me.Timeout = 300000
+            Me.Url = URL
         End Sub
         
         ''' <summary>

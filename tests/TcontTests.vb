@@ -59,6 +59,15 @@ Public Class TcontTests
         Assert.AreEqual(totpay, o.TOTPAY)
     End Sub
 
+    ' A setup frame needs ten prices: 42 chars in version 1, 52 in version 2.
+    <TestCase(1, 39)>
+    <TestCase(2, 45)>
+    Public Sub ShortSetupFrameIsRefused(ver As Short, digits As Integer)
+        Dim o As New OSIM(ver, "01")
+        Assert.AreEqual("NAK", o.ACCEPTCOMMAND("C1" & StrDup(digits, "1"c)))
+        Assert.AreEqual("N1C0", o.OUTPUT)
+    End Sub
+
     <Test> Public Sub CONVINTNRPads()
         Dim t As New Tfunc(2, "COM1", True)
         Assert.AreEqual("000125", t.CONVINTNR(125, 6))

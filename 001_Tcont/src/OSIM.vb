@@ -85,12 +85,12 @@ Public Class OSIM
                 If VERZIO = 1 Then
                     ' A version 1 frame is 2 header chars plus ten 4-char prices, 42 chars in all.
                     ' Version 2 reads ten 5-char prices from index 2.
-                    If LCTEXT.Trim.Length >= 43 Then
+                    If LCTEXT.Trim.Length <> 42 Then
                         OUTPUT = "N" & LCTEXT(1) & "C0"
                         Return "NAK"
                     End If
                 Else
-                    If LCTEXT.Trim.Length < 43 Then
+                    If LCTEXT.Trim.Length < 52 Then
                         OUTPUT = "N" & LCTEXT(1) & "C0"
                         Return "NAK"
                     End If

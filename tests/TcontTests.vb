@@ -48,13 +48,14 @@ Public Class TcontTests
         Assert.AreEqual(4, o.TANKOLAS(1, 1))   ' already past 150
     End Sub
 
-    <TestCase(1, "1250", "001050", "001312")>
-    <TestCase(2, "21250", "2105000", "3131250")>
-    Public Sub FillEncoding(ver As Short, price As String, cant As String, totpay As String)
+    <TestCase(1, "1250", 10.5, "001050", "001312")>
+    <TestCase(2, "21250", 10.5, "2105000", "3131250")>
+    <TestCase(1, "1000", 0.29, "000029", "000029")>
+    Public Sub FillEncoding(ver As Short, price As String, qty As Double, cant As String, totpay As String)
         Dim o As New OSIM(ver, "01")
         o.SETPROD("01", "00", "00", "00", "00", "00")
         o.ACCEPTCOMMAND("C1" & price & StrDup(9 * price.Length, "0"c))
-        Assert.AreEqual(0, o.TANKOLAS(1, 10.5))
+        Assert.AreEqual(0, o.TANKOLAS(1, qty))
         Assert.AreEqual(cant, o.CANT)
         Assert.AreEqual(totpay, o.TOTPAY)
     End Sub

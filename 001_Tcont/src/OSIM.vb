@@ -312,8 +312,8 @@ Public Class OSIM
                 If VERZIO = 1 Then
 
                     'változók előállítása
-                    TEMP1 = Math.Truncate(PRICE * 100)
-                    LIQUANT = Math.Truncate(LDVARC * 100)
+                    TEMP1 = Math.Truncate(CDec(PRICE) * 100)
+                    LIQUANT = Math.Truncate(CDec(LDVARC) * 100)
 
                     'mennyiség formátumra hozása
                     Dim TSTR1 As String = LIQUANT.ToString.Trim

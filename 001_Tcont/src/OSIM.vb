@@ -347,7 +347,7 @@ Public Class OSIM
                     LISELCONT = LIQUANT.ToString.Trim.Length
                     LSSCANT = LIQUANT.ToString.Trim
                     LIAGRCONT = (6 - LISELCONT)
-                    LC_I = Math.Truncate((LDVARC - LIQUANT) * 10 ^ (LIAGRCONT))
+                    LC_I = Math.Truncate((CDec(LDVARC) - LIQUANT) * CDec(10 ^ (LIAGRCONT)))
                     LSSDENS = LC_I.ToString.Trim
                     LIAR1 = LSSDENS.Trim.Length
                     For LILP3 = LIAR1 + 1 To LIAGRCONT
@@ -358,7 +358,7 @@ Public Class OSIM
                     LISELCONT = TEMP1.ToString.Trim.Length
                     LSSCANT = TEMP1.ToString.Trim
                     LIAGRCONT = (6 - LISELCONT)
-                    LC_I = Math.Truncate((PRICE - TEMP1) * 10 ^ (LIAGRCONT))
+                    LC_I = Math.Truncate((CDec(PRICE) - TEMP1) * CDec(10 ^ (LIAGRCONT)))
                     LSSDENS = LC_I.ToString.Trim
                     LIAR1 = LSSDENS.Trim.Length
                     For LILP4 = LIAR1 + 1 To LIAGRCONT

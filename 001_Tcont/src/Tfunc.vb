@@ -154,7 +154,7 @@ Public Class Tfunc
         If simulate = False Then
             ' The reply is read once, after this fixed pause. Bytes that arrive later are left in the
             ' buffer, and the next call drains them.
-            If lctext.Chars(1) = "H" Then
+            If lctext.Chars(0) = "H" Then
 
                 System.Threading.Thread.Sleep(300)
             Else
@@ -278,6 +278,7 @@ Public Class Tfunc
 
                     End Select
                 Catch ex As Exception
+                    tport.Close()
                     Return "ERR"
                 End Try
 
@@ -361,6 +362,7 @@ Public Class Tfunc
             While tport.BytesToRead > 0 And (sen = False)
 
                 ch = Chr(0)
+                tmp = ""
                 While tport.BytesToRead > 0 And ch <> Chr(3)
                     inputb(0) = CByte(tport.ReadChar)
 
@@ -462,7 +464,7 @@ Public Class Tfunc
         LCTMP = LNPRET.ToString.Trim
 
         If LNPRET.ToString.Trim.Length > LG Then
-            Return LNPRET.ToString.Trim.Substring(0, 4)
+            Return LNPRET.ToString.Trim.Substring(0, LG)
         End If
 
         For i = 1 To LG - LNPRET.ToString.Trim.Length

@@ -11,6 +11,9 @@ Public Class TelbeRaTests
         Assert.AreEqual("1,234,567", l.Text)
         Assert.AreEqual(-12345.6, l.setTextNumber("-12345.6"))
         Assert.AreEqual("-12,345.6", l.Text)
+        ' A digit past the culture's two decimals is dropped before grouping.
+        Assert.AreEqual(12345.67, l.setTextNumber("12345.678"))
+        Assert.AreEqual("12,345.67", l.Text)
     End Sub
 
     <Test> Public Sub CalculatorKeys()

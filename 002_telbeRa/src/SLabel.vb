@@ -47,10 +47,11 @@ Public Class SLabel
             End If
             If numberOfDecDigits > numberOfDecimals Then
                 sText = sText.Substring(0, sText.Length - 1)
+                numberOfDecDigits -= 1
                 Number = Convert.ToDouble(sText)
-                If sText.Length - numberOfDecDigits > 4 Then
+                If sText.Length - (sText.IndexOf("-") + 1) - numberOfDecDigits > 4 Then
                     Dim i As Integer
-                    For i = sText.Length - 4 - (numberOfDecDigits + 1) To 0 Step -3
+                    For i = sText.Length - 4 - (numberOfDecDigits + 1) To sText.IndexOf("-") + 1 Step -3
                         sText = sText.Substring(0, i + 1) + separadorMiles + sText.Substring(i + 1)
                     Next
 

@@ -30,6 +30,12 @@ Public Class TelbeRaTests
         CType(c.Controls("SButton10"), Button).PerformClick()
         CType(c.Controls("SButton10"), Button).PerformClick()
         Assert.AreEqual("1,234", c.Controls("SLabel1").Text)
+        ' A typed trailing zero stays: the 5 past the two decimals is dropped, not put in its place.
+        For Each k In {"SButton11", "SButton1", "SButton12", "SButton5"}
+            CType(c.Controls(k), Button).PerformClick()
+        Next
+        Assert.AreEqual("1,234.10", c.Controls("SLabel1").Text)
+        Assert.AreEqual(1234.1, c.numarPeCalculator)
         f.Close()
     End Sub
 

@@ -111,10 +111,10 @@ Partial Public Class SCalculator
             stringNumar = stringNumar.Substring(0, stringNumar.Length - 1)
             If calculatorNumeric = True Then
                 numarPeCalculator = SLabel1.setTextNumber(stringNumar)
-                ' The entry is replaced by the value's text only for a nonzero value with a
+                ' The entry is replaced by the label's text only for a nonzero value with a
                 ' fractional part; whole values and zero keep the typed text, such as "3.".
                 If numarPeCalculator <> 0 And (Math.Round(numarPeCalculator, MidpointRounding.ToEven) <> numarPeCalculator) Then
-                    stringNumar = numarPeCalculator.ToString
+                    stringNumar = SLabel1.Text
                 End If
             Else
                 SLabel1.Text = stringNumar
@@ -142,8 +142,11 @@ Partial Public Class SCalculator
         End If
         If calculatorNumeric = True Then
             numarPeCalculator = SLabel1.setTextNumber(stringNumar)
+            ' A fractional entry is rebuilt from the label, which keeps a typed trailing zero
+            ' ("5.10") and drops a digit past the culture's decimals; setTextNumber skips the
+            ' thousands separators the label holds.
             If numarPeCalculator <> 0 And (Math.Round(numarPeCalculator, MidpointRounding.ToEven) <> numarPeCalculator) Then
-                stringNumar = numarPeCalculator.ToString
+                stringNumar = SLabel1.Text
             End If
         Else
             SLabel1.Text = stringNumar

@@ -74,12 +74,14 @@ Partial Public Class SCalculator
         If stringNumar.IndexOf(newChar) = -1 Then
             ' The font size depends on the label text as it was before this key: more than 12
             ' characters gives 12 pt, otherwise 24 pt.
+            Dim fontVechi As Font = briviniaFont
             If SLabel1.Text.Length > 12 Then
                 briviniaFont = New Font(FontFamily.GenericSansSerif, 12, FontStyle.Bold, GraphicsUnit.Point)
             Else
                 briviniaFont = New Font(FontFamily.GenericSansSerif, 24, FontStyle.Bold, GraphicsUnit.Point)
             End If
             SLabel1.Font = briviniaFont
+            If fontVechi IsNot Nothing AndAlso fontVechi IsNot SLabel1.Font Then fontVechi.Dispose()
             stringNumar &= newChar.ToString
             If calculatorNumeric = True Then
                 numarPeCalculator = SLabel1.setTextNumber(stringNumar)
@@ -102,12 +104,14 @@ Partial Public Class SCalculator
     Private Sub SButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SButton10.Click
         ' An empty entry makes clear-last a no-op, so Substring never gets a negative length.
         If stringNumar.Length > 0 Then
+            Dim fontVechi As Font = briviniaFont
             If SLabel1.Text.Length > 12 Then
                 briviniaFont = New Font(FontFamily.GenericSansSerif, 12, FontStyle.Bold, GraphicsUnit.Point)
             Else
                 briviniaFont = New Font(FontFamily.GenericSansSerif, 24, FontStyle.Bold, GraphicsUnit.Point)
             End If
             SLabel1.Font = briviniaFont
+            If fontVechi IsNot Nothing AndAlso fontVechi IsNot SLabel1.Font Then fontVechi.Dispose()
             stringNumar = stringNumar.Substring(0, stringNumar.Length - 1)
             If calculatorNumeric = True Then
                 numarPeCalculator = SLabel1.setTextNumber(stringNumar)
@@ -127,12 +131,14 @@ Partial Public Class SCalculator
     End Sub
 
     Public Function buttonClick(ByVal numar As Integer, ByVal numarNumar As Double, ByVal numarText As String)
+        Dim fontVechi As Font = briviniaFont
         If SLabel1.Text.Length > 12 Then
             briviniaFont = New Font(FontFamily.GenericSansSerif, 12, FontStyle.Bold, GraphicsUnit.Point)
         Else
             briviniaFont = New Font(FontFamily.GenericSansSerif, 24, FontStyle.Bold, GraphicsUnit.Point)
         End If
         SLabel1.Font = briviniaFont
+        If fontVechi IsNot Nothing AndAlso fontVechi IsNot SLabel1.Font Then fontVechi.Dispose()
         ' A lone "0" is replaced rather than appended, so pressing 5 after a reset gives "5", not
         ' "05".
         If stringNumar <> "0" Then

@@ -99,15 +99,11 @@ Partial Public Class INPUT
     End Sub
 
     ''' <summary>
-    ''' Like OK, Enter drops "%" and "?" and replaces an entry that reads as zero with "1".
+    ''' Enter reads the entry as OK does.
     ''' </summary>
     Private Sub CodClient_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NewCantitate.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
-            newCant = NewCantitate.Text.Replace("%", "").Replace("?", "")
-            If Val(newCant) = 0 Then
-                newCant = "1"
-            End If
-            Me.Close()
+            OK_Click(sender, e)
         End If
         NewCantitate.Focus()
     End Sub

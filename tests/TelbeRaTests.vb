@@ -40,7 +40,7 @@ Public Class TelbeRaTests
     End Sub
 
     <Test> Public Sub KeypadOpensWithKeys()
-        Dim f As New Class1()
+        Dim f As New SCalculatorForm()
         f.Show()
         Assert.AreEqual(13, f.Controls.OfType(Of SButton).Count())
         Assert.AreEqual(1, f.Controls.OfType(Of SLabel).Count())

@@ -1,4 +1,4 @@
-Partial Class Class1
+Partial Class SCalculatorForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents SButton12 As telbeRa.SButton
@@ -225,7 +225,7 @@ Partial Class Class1
         Me.SButton13.Text = "OK"
         Me.SButton13.UseVisualStyleBackColor = True
         '
-        'Class1
+        'SCalculatorForm
         '
         Me.ClientSize = New System.Drawing.Size(267, 326)
         Me.ControlBox = False
@@ -245,7 +245,7 @@ Partial Class Class1
         Me.Controls.Add(Me.SLabel1)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "Class1"
+        Me.Name = "SCalculatorForm"
         Me.ResumeLayout(False)
 
     End Sub

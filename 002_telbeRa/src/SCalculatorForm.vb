@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Numeric keypad form with a display label, digit, point, C and OK keys.
 ''' </summary>
-Public Class Class1
+Public Class SCalculatorForm
 
     Public Sub New()
         MyBase.New()

@@ -6,8 +6,7 @@ Public Class SLabel
         MyBase.AutoSize = False
         MyBase.Width = 232
         MyBase.Height = 44
-        Dim myFont As New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 24, FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
-        MyBase.Font = myFont
+        MyBase.Font = New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 24, FontStyle.Bold, System.Drawing.GraphicsUnit.Point)
         MyBase.TextAlign = ContentAlignment.BottomRight
         MyBase.BackColor = Color.White
         MyBase.Text = ""
@@ -29,10 +28,10 @@ Public Class SLabel
         ' decimal separator. Grouping characters already in the input are removed, so grouping
         ' always starts from bare digits.
         If decimalSeparator.ToString = "." Then
-            sText = sText.Replace(",".ToString, ("").ToString)
+            sText = sText.Replace(",", "")
             separadorMiles = ","
         Else
-            sText = sText.Replace(".".ToString, ("").ToString)
+            sText = sText.Replace(".", "")
             separadorMiles = "."
         End If
         Dim Number As Double
@@ -42,7 +41,7 @@ Public Class SLabel
             numberBeforeTheDecimal = Convert.ToInt32(Math.Truncate(Number))
             Dim numberOfDecDigits As Integer = sText.Substring(sText.IndexOf(decimalSeparator) + 1).Length
             ' A lone separator holds no digits, so it is not converted.
-            If sText.ToString() <> decimalSeparator.ToString() Then
+            If sText <> decimalSeparator.ToString() Then
                 Number = Convert.ToDouble(sText)
             End If
             If numberOfDecDigits > numberOfDecimals Then
@@ -84,12 +83,12 @@ Public Class SLabel
         Me.Text = sText
 
         ' Empty text or a lone separator returns 0 instead of being converted.
-        If sText.Length = 0 Or sText.ToString() = decimalSeparator.ToString() Then
+        If sText.Length = 0 Or sText = decimalSeparator.ToString() Then
             Number = 0
         Else
             ' The displayed text now holds separators, so they are removed before parsing with the
             ' current culture.
-            sText = sText.Replace(separadorMiles.ToString(), ("").ToString)
+            sText = sText.Replace(separadorMiles.ToString(), "")
             Number = Convert.ToDouble(sText)
         End If
         Return Number

@@ -68,8 +68,7 @@ Partial Public Class SCalculator
         ' The separator comes from the current culture, so a culture using a comma enters ","
         ' here. Only its first character is kept.
         Dim newChar As Char = ""
-        Dim info As System.Globalization.NumberFormatInfo = System.Globalization.NumberFormatInfo.CurrentInfo
-        newChar = info.NumberDecimalSeparator.ToString
+        newChar = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
         ' An entry holds at most one separator; pressing again once one is present does nothing.
         If stringNumar.IndexOf(newChar) = -1 Then
             ' The font size depends on the label text as it was before this key: more than 12

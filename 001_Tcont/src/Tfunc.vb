@@ -36,7 +36,7 @@ Public Class Tfunc
     Private Function Texecute(ByVal lctext As String) As String
         Dim tmp As String
         Dim ch As Char
-        Dim NEXTCMD As String
+        Dim CHECKSUM As String
     
         Dim sen As Boolean = False
         Dim outp(0) As Byte
@@ -76,13 +76,13 @@ Public Class Tfunc
 
             ' Hex gives a single digit below 16, so it is padded to keep the checksum at exactly
             ' two characters.
-            NEXTCMD = Microsoft.VisualBasic.Hex(i)
-            If NEXTCMD.Length = 1 Then
-                NEXTCMD = "0" + NEXTCMD
+            CHECKSUM = Microsoft.VisualBasic.Hex(i)
+            If CHECKSUM.Length = 1 Then
+                CHECKSUM = "0" + CHECKSUM
             End If
 
             ' The frame is STX, the command, the two checksum digits, then ETX.
-            tmp = Chr(2) + lctext + NEXTCMD + Chr(3)
+            tmp = Chr(2) + lctext + CHECKSUM + Chr(3)
 
             ' The port is opened on demand and closed again at the end of each exchange.
             If tport.IsOpen = False Then

@@ -303,44 +303,34 @@ Public Class Tfunc
     ''' </summary>
     Public Function Tdisable(ByVal CashrID As String, ByVal DispensID As String) As String
         Dim lcTcmd As String
-        Dim lcTretval As String
         lcTcmd = "A" + CashrID + DispensID
-        lcTretval = Texecute(lcTcmd)
-        Return lcTretval
+        Return Texecute(lcTcmd)
     End Function
 
     Public Function Tenable(ByVal CashrID As String, ByVal DispensID As String) As String
         Dim lcTcmd As String
-        Dim lcTretval As String
         lcTcmd = "B" + CashrID + DispensID
-        lcTretval = Texecute(lcTcmd)
-        Return lcTretval
+        Return Texecute(lcTcmd)
     End Function
 
     Public Function TReserve(ByVal CashrID As String, ByVal DispensID As String) As String
         Dim lcTcmd As String
-        Dim lcTretval As String
         ' The trailing flag separates reserve ("1") from release ("0"), which share the command
         ' letter E.
         lcTcmd = "E" + CashrID + DispensID + "1"
-        lcTretval = Texecute(lcTcmd)
-        Return lcTretval
+        Return Texecute(lcTcmd)
     End Function
 
     Public Function Tfree(ByVal CashrID As String, ByVal DispensID As String) As String
         Dim lcTcmd As String
-        Dim lcTretval As String
         lcTcmd = "E" + CashrID + DispensID + "0"
-        lcTretval = Texecute(lcTcmd)
-        Return lcTretval
+        Return Texecute(lcTcmd)
     End Function
 
     Public Function Tpay(ByVal CashrID As String, ByVal DispensID As String) As String
         Dim lcTcmd As String
-        Dim lcTretval As String
         lcTcmd = "F" + CashrID + DispensID
-        lcTretval = Texecute(lcTcmd)
-        Return lcTretval
+        Return Texecute(lcTcmd)
     End Function
 
     ''' <summary>
@@ -441,10 +431,8 @@ Public Class Tfunc
 
     Public Function TSETPRICE(ByVal CashrID As String, ByVal PRICELIST As String) As String
         Dim lcTcmd As String
-        Dim lcTretval As String
         lcTcmd = "C" + CashrID + PRICELIST
-        lcTretval = Texecute(lcTcmd)
-        Return lcTretval
+        Return Texecute(lcTcmd)
     End Function
 
 

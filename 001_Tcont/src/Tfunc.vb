@@ -38,7 +38,6 @@ Public Class Tfunc
         Dim ch As Char
         Dim CHECKSUM As String
     
-        Dim sen As Boolean = False
         Dim outp(0) As Byte
         Dim inputb(0) As Byte
         Dim j As Integer = 0
@@ -124,7 +123,6 @@ Public Class Tfunc
                 Return "ERR"
             End Try
 
-            Dim bc As Integer = 0
 
             Try
 

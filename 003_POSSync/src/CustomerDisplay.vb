@@ -50,7 +50,7 @@ Public Class CustomerDisplay
         cPret = System.Math.Round(nPretA, 2, MidpointRounding.AwayFromZero).ToString
         ' The total uses the unrounded price and quantity, so 3 x 1.333 gives 3.999 and shows as
         ' "4", not 3 x 1.33.
-        cTotal = System.Math.Round(CDbl(nPretA * nCantitate), 2, MidpointRounding.AwayFromZero).ToString
+        cTotal = System.Math.Round(nPretA * nCantitate, 2, MidpointRounding.AwayFromZero).ToString
 
         ' The 23 spaces pad short text so Substring(0, 20) always yields exactly 20 characters,
         ' and longer text is cut.

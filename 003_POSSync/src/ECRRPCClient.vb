@@ -317,7 +317,7 @@ Public Class ECRRPCClient
             Return CInt(resp.Value)
 
         Catch ex As Exception
-            Return CInt(0)
+            Return 0
         End Try
     End Function
 
@@ -655,13 +655,13 @@ Public Class ECRRPCClient
             Dim resp As XmlRpcResponse = client.Send(cServerAddress)
 
             If resp.IsFault Then
-                Return CInt(-1)
+                Return -1
             Else
                 Return CInt(resp.Value)
             End If
 
         Catch ex As Exception
-            Return CInt(-1)
+            Return -1
         End Try
     End Function
 

@@ -12,7 +12,6 @@ Public Class ECRRPCServer
         MyBase.New(True)
 
         port = My.Settings.nECRServerPort
-        port = port
 
         server = New XmlRpcServer(port)
         server.Add("ECR", Me)

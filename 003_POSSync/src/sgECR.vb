@@ -39,7 +39,6 @@ Public Class sgECR
     ''' value.
     ''' </summary>
     Public Sub New(ByVal cECRServerAddress As String)
-        bServer = bServer
         oECR = New ECRRPCClient(cECRServerAddress)
     End Sub
 

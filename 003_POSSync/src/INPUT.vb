@@ -101,7 +101,7 @@ Partial Public Class INPUT
     ''' <summary>
     ''' Enter reads the entry as OK does.
     ''' </summary>
-    Private Sub CodClient_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NewCantitate.KeyPress
+    Private Sub NewCantitate_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NewCantitate.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
             OK_Click(sender, e)
         End If

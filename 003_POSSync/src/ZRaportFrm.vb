@@ -229,14 +229,14 @@ Public Class ZRaportFrm
         objwriter.Close()
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AnulareBTN.Click
+    Private Sub AnulareBTN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AnulareBTN.Click
         Me.Ztxt.Visible = False
         Me.AnulareBTN.Enabled = False
         Me.SalvareBTN.Enabled = False
         Me.ImprimareBTN.Enabled = False
     End Sub
 
-    Private Sub ToolStripButton3_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles SalvareBTN.Click
+    Private Sub SalvareBTN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SalvareBTN.Click
         Dim filename As String
         filename = Service.SelectedCasier.ToString + My.Settings.cas_cod + Date.Now.ToString("yyyyMMdd")
         SaveFileDialog1.FileName = filename

@@ -333,7 +333,7 @@ Public Class serviceform
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BonDepunere.Click
+    Private Sub BonDepunere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BonDepunere.Click
 
         Dim bStat As Boolean = SendBon()
     End Sub

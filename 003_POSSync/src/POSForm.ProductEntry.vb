@@ -93,10 +93,10 @@ Partial Public Class POSForm
                         End If
                         ' The price is read back from newCant after InputPretAFRM closes, so the
                         ' quantity is parked here and put back afterwards.
-                        dim tmpNewPretA as Double =newCant
+                        dim tmpNewCant as Double =newCant
                         InputPretAFRM.ShowDialog()
                         newPretA = newCant
-                        newCant = CStr(tmpNewPretA)
+                        newCant = CStr(tmpNewCant)
                         ' Unchecked so the manual price applies to this one line only.
                         CHBIntPretA.Checked = False
                     Else

@@ -151,10 +151,10 @@ Partial Public Class POSForm
 
     End Sub
     ''' <summary>
-    ''' sMsto_cod is compared with the "index" column, the 1-based position set by ListRefresh, not
+    ''' sIndex is compared with the "index" column, the 1-based position set by ListRefresh, not
     ''' with the product code.
     ''' </summary>
-    Private Function stergepoz(ByVal sMsto_cod As String, ByVal bAnulareBonZero As Boolean)
+    Private Function stergepoz(ByVal sIndex As String, ByVal bAnulareBonZero As Boolean)
         Dim bSuccess As Boolean = True
         ' The form stays disabled while the line is voided so no other button can act on a
         ' half-removed line.
@@ -162,7 +162,7 @@ Partial Public Class POSForm
 
         If Not Service.Functions._Stornare Then
             For i As Integer = 0 To TblSync.Rows.Count - 1
-                If (TblSync.Rows(i)("index") = sMsto_cod) Then
+                If (TblSync.Rows(i)("index") = sIndex) Then
                     oCustomerDisplay.DisplayStorno(CDbl(TblSync.Rows(i)("cantitate")), CStr(TblSync.Rows(i)("descriere")))
                     DataCL.TCONTSTERGE(i)
                     TblSync.Rows(i).Delete()
@@ -174,7 +174,7 @@ Partial Public Class POSForm
         ElseIf Service.Functions._Stornare = True Then
             If Not My.Settings.fiscal Then
                 For i As Integer = 0 To TblSync.Rows.Count - 1
-                    If (TblSync.Rows(i)("index") = sMsto_cod) Then
+                    If (TblSync.Rows(i)("index") = sIndex) Then
                         oCustomerDisplay.DisplayStorno(CDbl(TblSync.Rows(i)("cantitate")), CStr(TblSync.Rows(i)("descriere")))
                         DataCL.TCONTSTERGE(i)
                         TblSync.Rows(i).Delete()
@@ -184,7 +184,7 @@ Partial Public Class POSForm
                 ListRefresh()
             ElseIf My.Settings.fiscal = True Then
                 For i As Integer = 0 To TblSync.Rows.Count - 1
-                    If (TblSync.Rows(i)("index") = sMsto_cod) Then
+                    If (TblSync.Rows(i)("index") = sIndex) Then
                         If My.Settings.bImpType Then
                             Dim csir As String = CStr(TblSync.Rows(i)("descriere"))
                             Dim unitcode As Integer = CInt(ECR.GET_ECR_UNITCOD(False, TblSync.Rows(i)("um").ToString))
@@ -442,13 +442,13 @@ Partial Public Class POSForm
 
     End Function
 
-    Private Sub ModCant(ByVal sMsto_cod As String, ByVal cant As String)
+    Private Sub ModCant(ByVal sIndex As String, ByVal cant As String)
 
         Dim nTotalLines As Integer = TblSync.Rows.Count
         Dim i As Integer
         ' If nothing matches, i ends equal to nTotalLines, and the check below skips the change.
         For i = 0 To nTotalLines - 1
-            If TblSync.Rows(i)("index") = sMsto_cod Then
+            If TblSync.Rows(i)("index") = sIndex Then
                 Exit For
             End If
         Next
@@ -470,7 +470,7 @@ Partial Public Class POSForm
                 ' new quantity. A zero quantity or price leaves it just removed.
                 If My.Settings.fiscal And My.Settings.bImpType Then
 
-                    If stergepoz(sMsto_cod, False) Then
+                    If stergepoz(sIndex, False) Then
                         'storno
                         If Val(cant) * Val(sPrice) > 0 Then
                             DataCL.PutInList(sProdCode, sPrice, sTva, cant, sDescription, sUm, True)

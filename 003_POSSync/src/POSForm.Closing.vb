@@ -260,7 +260,6 @@ Partial Public Class POSForm
 
     End Function
     Private Function ImprimaInchidere(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCash As Double, ByVal codCLIENT As String) As Boolean
-        Dim bFiscalPay As Boolean = True
         Dim nIndex As Integer = TblBon.Rows.Count
         Dim row As System.Data.DataRow
         Dim oStreamWriter As System.IO.StreamWriter
@@ -334,7 +333,7 @@ Partial Public Class POSForm
             oStreamWriter.WriteLine(sCurrentLine)
         Next yy
         'write pay
-        ImprimaInchidere = Pay(payCARD, payCHECK, payCash, oStreamWriter, bFiscalPay)
+        ImprimaInchidere = Pay(payCARD, payCHECK, payCash, oStreamWriter, True)
 
         ' The total is kept for the daily report and then cleared so the next receipt starts from
         ' zero; a refused payment keeps it for the next try.

@@ -20,13 +20,12 @@ Partial Public Class POSForm
     End Sub
 
     Private Sub POSForm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        Dim fiscal As Boolean = True
         Me.lblUtilizator.Text = SelectedCasierName
         Me.lblCasCod.Text = My.Settings.cas_cod
         ' A fiscal setting of 0 marks the indicator red.
         If My.Settings.fiscal = 0 Then
             Me.PictureBox2.BackColor = Color.Red
-        ElseIf My.Settings.fiscal = fiscal Then
+        ElseIf My.Settings.fiscal = True Then
             Me.PictureBox2.BackColor = Color.AliceBlue
         End If
         ' Setup runs only while GetCode is empty. Once it is set to "MSTOC", later activations

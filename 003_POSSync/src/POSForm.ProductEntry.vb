@@ -39,7 +39,6 @@ Partial Public Class POSForm
     Private Sub PBSelect(ByVal nr As Integer)
 
         Dim found As Boolean
-        Dim bindr As Boolean = True
 
         Dim keyindex As Integer
         Dim keyfound As String
@@ -131,7 +130,7 @@ Partial Public Class POSForm
                     If Not My.Settings.fiscal Then
                         DataCL.PutInList(keyfound, newPretA, dsglobal.Tables(2).Rows(i).Item("ptva"), newCant, dsGlobal.Tables(2).Rows(i).Item("descriere"), dsGlobal.Tables(2).Rows(i).Item("masu_id"), False)
                     Else
-                        If My.Settings.fiscal = bindr Then
+                        If My.Settings.fiscal = True Then
                             DataCL.PutInList(keyfound, newPretA, dsGlobal.Tables(2).Rows(i).Item("ptva"), newCant, dsGlobal.Tables(2).Rows(i).Item("descriere"), dsGlobal.Tables(2).Rows(i).Item("masu_id"), True)
                         End If
                     End If
@@ -218,7 +217,6 @@ Partial Public Class POSForm
     End Sub
 
     Private Sub tboxBAR_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tboxBAR.KeyPress
-        Dim bindr As Boolean = True
         Dim found As Boolean = False
         Dim comparam As String
         Dim newPretA As Double
@@ -275,7 +273,7 @@ Partial Public Class POSForm
                                 If Not My.Settings.fiscal Then
                                     DataCL.PutInList(comparam, newPretA, dsGlobal.Tables(2).Rows(i).Item("ptva"), newCant, dsGlobal.Tables(2).Rows(i).Item("descriere"), dsGlobal.Tables(2).Rows(i).Item("masu_id"), False)
                                 Else
-                                    If My.Settings.fiscal = bindr Then
+                                    If My.Settings.fiscal = True Then
                                         DataCL.PutInList(comparam, newPretA, dsGlobal.Tables(2).Rows(i).Item("ptva"), newCant, dsGlobal.Tables(2).Rows(i).Item("descriere"), dsGlobal.Tables(2).Rows(i).Item("masu_id"), True)
                                     End If
                                 End If
@@ -408,8 +406,7 @@ Partial Public Class POSForm
                 msgCant = bcode.Substring(7, 2)
                 msgValue = bcode.Substring(9, 3)
                 ' Val always parses "." as the decimal point, whatever the culture.
-                Dim newPrice As Double = Math.Round(Val(msgCant & "." & msgValue), 3, MidpointRounding.AwayFromZero)
-                lcCantitate = newPrice.ToString
+                lcCantitate = Math.Round(Val(msgCant & "." & msgValue), 3, MidpointRounding.AwayFromZero).ToString
                  bcode = msgcod
             Else ' cantar normal 
                 If btnScale.Visible Then

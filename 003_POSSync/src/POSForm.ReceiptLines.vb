@@ -507,7 +507,6 @@ Partial Public Class POSForm
     End Sub
 
     Private Sub ActComanda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ActComanda.KeyPress
-        Dim exist As Boolean = True
         Dim isExist As Boolean = False
 
         ' Once a '%' arrives, the entry box shows '*' for the rest of the input. The '%' and '?'
@@ -558,7 +557,7 @@ Partial Public Class POSForm
 
                     If Not My.Settings.fiscal Then
                         DataCL.PutInList(strmsto_cod, CStr(nPretProdus), DSGlobal.Tables(2).Rows(i).Item("ptva"), newCant, DSGlobal.Tables(2).Rows(i).Item("descriere"), DSGlobal.Tables(2).Rows(i).Item("masu_id"), False)
-                    ElseIf My.Settings.fiscal = exist Then
+                    ElseIf My.Settings.fiscal = True Then
                         DataCL.PutInList(strmsto_cod, CStr(nPretProdus), DSGlobal.Tables(2).Rows(i).Item("ptva"), newCant, DSGlobal.Tables(2).Rows(i).Item("descriere"), DSGlobal.Tables(2).Rows(i).Item("masu_id"), True)
                     End If
                     oCustomerDisplay.DisplaySaleLine(Val(newCant), Val(nPretProdus), DSGlobal.Tables(2).Rows(i).Item("descriere"), DSGlobal.Tables(2).Rows(i).Item("masu_id"))
@@ -586,14 +585,12 @@ Partial Public Class POSForm
 
     Private Sub btnInchidere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInchidere.Click
         SetBtnScale("0.000kg")
-        Dim nTCContactive As Boolean = TCCREATED
         ' The timer is stopped only while the receipt is being closed.
-        If nTCContactive Then TimerTCONT.Stop()
+        If TCCREATED Then TimerTCONT.Stop()
         GlobalInchidere()
         ' TCCREATED is read again after closing, so the timer restarts only if it is true at that
         ' point.
-        nTCContactive = TCCREATED
-        If nTCContactive Then TimerTCONT.Start()
+        If TCCREATED Then TimerTCONT.Start()
     End Sub
 
 End Class

@@ -282,10 +282,10 @@ Partial Public Class POSForm
         ' Day and two-digit year with an unpadded month. The time part follows the current
         ' culture.
         row.Item("datatime") = Format(Now, "dd'/'M'/'yy") & " " & Date.Now.ToLongTimeString
-        row.Item("clie_cod") = codCLIENT.ToString
+        row.Item("clie_cod") = codCLIENT
         row.Item("nr_doc") = CurentBonNr.ToString
         row.Item("cas_cod") = My.Settings.cas_cod
-        row.Item("casi_cod") = SelectedCasier.ToString
+        row.Item("casi_cod") = SelectedCasier
         If Credit = True Then row.Item("credit") = "1" Else row.Item("credit") = "0"
         row.Item("subu_cod") = My.Settings.unit_cod
         row.Item("imprima") = "0"
@@ -302,10 +302,10 @@ Partial Public Class POSForm
         ' before "|".
         sCurrentLine = sCurrentLine & My.Settings.INBORD_COD & ";"
         sCurrentLine = sCurrentLine & Format(Now, "dd'/'M'/'yy") & " " & Date.Now.ToLongTimeString & ";"
-        sCurrentLine = sCurrentLine & codCLIENT.ToString & ";"
+        sCurrentLine = sCurrentLine & codCLIENT & ";"
         sCurrentLine = sCurrentLine & CurentBonNr.ToString & ";"
         sCurrentLine = sCurrentLine & My.Settings.cas_cod & ";"
-        sCurrentLine = sCurrentLine & SelectedCasier.ToString & ";"
+        sCurrentLine = sCurrentLine & SelectedCasier & ";"
         If Credit = True Then sCurrentLine = sCurrentLine & "1;" Else sCurrentLine = sCurrentLine & "0;"
         ' Credit is cleared only after it has been written, so the next sale starts as non-credit.
         Credit = False
@@ -361,10 +361,10 @@ Partial Public Class POSForm
         row = TblBon.NewRow
         row.Item("PosBord_cod") = My.Settings.INBORD_COD
         row.Item("datatime") = Format(Now, "dd'/'M'/'yy") & " " & Date.Now.ToLongTimeString
-        row.Item("clie_cod") = codCLIENT.ToString
+        row.Item("clie_cod") = codCLIENT
         row.Item("nr_doc") = CurentBonNr.ToString
         row.Item("cas_cod") = My.Settings.cas_cod
-        row.Item("casi_cod") = SelectedCasier.ToString
+        row.Item("casi_cod") = SelectedCasier
         If Credit = True Then row.Item("credit") = "1" Else row.Item("credit") = "0"
         row.Item("subu_cod") = My.Settings.unit_cod
         row.Item("imprima") = "0"
@@ -376,10 +376,10 @@ Partial Public Class POSForm
         sCurrentLine = Nothing
         sCurrentLine = sCurrentLine & My.Settings.INBORD_COD & ";"
         sCurrentLine = sCurrentLine & Format(Now, "dd'/'M'/'yy") & " " & Date.Now.ToLongTimeString & ";"
-        sCurrentLine = sCurrentLine & codCLIENT.ToString & ";"
+        sCurrentLine = sCurrentLine & codCLIENT & ";"
         sCurrentLine = sCurrentLine & CurentBonNr.ToString & ";"
         sCurrentLine = sCurrentLine & My.Settings.cas_cod & ";"
-        sCurrentLine = sCurrentLine & SelectedCasier.ToString & ";"
+        sCurrentLine = sCurrentLine & SelectedCasier & ";"
         If Credit = True Then sCurrentLine = sCurrentLine & "1;" Else sCurrentLine = sCurrentLine & "0;"
         Credit = False
         sCurrentLine = sCurrentLine & My.Settings.unit_cod & ";"

@@ -48,10 +48,10 @@ Partial Public Class POSForm
 
         row_save("datatime") = Format(Now(), "dd'/'M'/'yy") & " " & DateTime.Now.ToLongTimeString
 
-        row_save("clie_cod") = codCLIENT.ToString ' the client cod
+        row_save("clie_cod") = codCLIENT ' the client cod
         row_save("nr_doc") = CurentBonNr.ToString 'cont de bon
         row_save("cas_cod") = My.Settings.cas_cod ' prelua casa in care se face vanzarea
-        row_save("casi_cod") = SelectedCasier.ToString
+        row_save("casi_cod") = SelectedCasier
 
         If Credit Then 'Here is implemented the modality to do a sale on credit
             row_save("credit") = "1"
@@ -74,10 +74,10 @@ Partial Public Class POSForm
         txt_date = Nothing
         txt_date &= My.Settings.INBORD_COD & ";"
         txt_date &= Format(Now(), "dd'/'M'/'yy") & " " & DateTime.Now.ToLongTimeString & ";"
-        txt_date &= codCLIENT.ToString & ";"
+        txt_date &= codCLIENT & ";"
         txt_date &= CurentBonNr.ToString & ";" ' this is doc nr
         txt_date &= My.Settings.cas_cod & ";" 'cod casa
-        txt_date &= SelectedCasier.ToString & ";" 'cod casier
+        txt_date &= SelectedCasier & ";" 'cod casier
         If Credit Then 'cod de credit
             txt_date &= "1;"
         Else

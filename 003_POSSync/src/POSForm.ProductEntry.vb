@@ -433,18 +433,18 @@ Partial Public Class POSForm
         maxsor = dsGlobal.Tables(2).Rows.Count
         i = 0
         While i <= maxsor - 1
-            If dsGlobal.Tables(2).Rows(i).Item("barcode".Trim) = bcode Then
+            If dsGlobal.Tables(2).Rows(i).Item("barcode") = bcode Then
                  Beep(600, 100)
-                Return dsGlobal.Tables(2).Rows(i).Item("msto_cod".ToString)
+                Return dsGlobal.Tables(2).Rows(i).Item("msto_cod")
             End If
             i = i + 1
         End While
         maxsor = dsGlobal.Tables(0).Rows.Count
         i = 0
         While i <= maxsor - 1
-            If dsGlobal.Tables(0).Rows(i).Item("barcode".Trim) = bcode Then
+            If dsGlobal.Tables(0).Rows(i).Item("barcode") = bcode Then
                  Beep(600, 100)
-                Return dsGlobal.Tables(0).Rows(i).Item("msto_cod".ToString)
+                Return dsGlobal.Tables(0).Rows(i).Item("msto_cod")
             End If
             i = i + 1
         End While
@@ -461,9 +461,9 @@ Partial Public Class POSForm
         maxsor = dsGlobal.Tables(3).Rows.Count
         i = 0
         While i <= maxsor - 1
-            If dsGlobal.Tables(3).Rows(i).Item("CLIEFCOD".Trim) = bcode Then
+            If dsGlobal.Tables(3).Rows(i).Item("CLIEFCOD") = bcode Then
                 lblClientName.Text = "Client: " + dsGlobal.Tables(3).Rows(i).Item("clie_name")
-                Return dsGlobal.Tables(3).Rows(i).Item("clie_cod".ToString)
+                Return dsGlobal.Tables(3).Rows(i).Item("clie_cod")
             End If
             i = i + 1
         End While

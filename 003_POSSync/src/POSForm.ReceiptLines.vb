@@ -92,17 +92,17 @@ Partial Public Class POSForm
             Try
                 poz = " 1.5 "
 
-                csir = Service.TblSync.Rows(i).Item("descriere".ToString)
+                csir = Service.TblSync.Rows(i).Item("descriere")
                 poz = " 1.5.1 "
-                cant = Service.TblSync.Rows(i).Item("cantitate".ToString) ' cantitate
+                cant = Service.TblSync.Rows(i).Item("cantitate") ' cantitate
                 poz = " 1.5.2 "
-                tchar = Service.TblSync.Rows(i).Item("msto_cod".ToString)
+                tchar = Service.TblSync.Rows(i).Item("msto_cod")
                 poz = " 1.5.3 "
-                umas = Service.TblSync.Rows(i).Item("um".ToString) ' UM
+                umas = Service.TblSync.Rows(i).Item("um") ' UM
                 poz = " 1.5.4 "
-                sIndex = Service.TblSync.Rows(i).Item("index".ToString)
+                sIndex = Service.TblSync.Rows(i).Item("index")
                 poz = " 1.5.5 "
-                ctva = Service.TblSync.Rows(i).Item("pret_a".ToString)
+                ctva = Service.TblSync.Rows(i).Item("pret_a")
                 poz = " 1.5.6 "
 
                 item = New ListViewItem(csir)
@@ -187,7 +187,7 @@ Partial Public Class POSForm
                     If (TblSync.Rows(i)("index") = sIndex) Then
                         If My.Settings.bImpType Then
                             Dim csir As String = CStr(TblSync.Rows(i)("descriere"))
-                            Dim unitcode As Integer = CInt(ECR.GET_ECR_UNITCOD(False, TblSync.Rows(i)("um").ToString))
+                            Dim unitcode As Integer = ECR.GET_ECR_UNITCOD(False, TblSync.Rows(i)("um").ToString)
                             Dim LineNo As Integer = 1
 
                             Dim ctva As Integer
@@ -486,13 +486,13 @@ Partial Public Class POSForm
                     nfiFormatter.NumberGroupSeparator = ""
 
                     Dim l As LineVals = DataCL.CalcLineVals(sPrice, sTva, cant)
-                    TblSync.Rows(i).Item("tva") = CStr(l.lnTVA.ToString("N", nfiFormatter))
+                    TblSync.Rows(i).Item("tva") = l.lnTVA.ToString("N", nfiFormatter)
                     TblSync.Rows(i).Item("cantitate") = cant
 
                 End If
                 ListRefresh()
 
-                oCustomerDisplay.DisplayModificare(Val(cant), CStr(sDescription))
+                oCustomerDisplay.DisplayModificare(Val(cant), sDescription)
             End If
         End If
     End Sub

@@ -130,7 +130,7 @@ Public Class DataClass
         Dim HexN As Integer
         Dim temp As String
 
-        temp = New String(CType(Stream.Substring(StartPoz, 4), Char()))
+        temp = Stream.Substring(StartPoz, 4)
         temphex = Nothing
 
         For i = 0 To 3

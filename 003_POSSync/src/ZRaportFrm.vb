@@ -238,7 +238,7 @@ Public Class ZRaportFrm
 
     Private Sub SalvareBTN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SalvareBTN.Click
         Dim filename As String
-        filename = Service.SelectedCasier.ToString + My.Settings.cas_cod + Date.Now.ToString("yyyyMMdd")
+        filename = Service.SelectedCasier + My.Settings.cas_cod + Date.Now.ToString("yyyyMMdd")
         SaveFileDialog1.FileName = filename
         SaveFileDialog1.InitialDirectory = My.Settings.export_path
         ' The file is written, and the receipts cleared, only in FileOk. Cancelling the dialog
@@ -252,7 +252,7 @@ Public Class ZRaportFrm
 
     Private Sub ImprimareBTN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImprimareBTN.Click
         Dim filename As String
-        filename = Service.SelectedCasier.ToString + My.Settings.cas_cod + Date.Now.ToString("yyyyMMdd")
+        filename = Service.SelectedCasier + My.Settings.cas_cod + Date.Now.ToString("yyyyMMdd")
         SaveFileDialog1.FileName = filename
         SaveFileDialog1.InitialDirectory = My.Settings.export_path
         SaveFileDialog1.ShowDialog()

@@ -307,14 +307,17 @@ Public Class SalesTests
         Assert.AreEqual({"102;9.90;1.58;19;1.0000;0~", "3;20;"}, bon.Skip(1).ToArray)
         StringAssert.Contains("STORNO linia 1" & vbLf & "APA MINERALA 2L  1.000 BUC x 3.50 = -3.50  TVA 1" & vbLf & "CARD  20.00" & vbLf & "TOTAL  9.90" & vbLf & "REST  10.10", Printed("ecr_receipts.txt").Substring(ecrBefore).Replace(vbCr, ""))
         Assert.AreEqual("9.9", Service.TblZrap.Rows(1)("valoare"))
-        ' A payment the register refuses (its receipt was voided): the sale stays on the screen.
-        Scan("5941234000013")
-        Service.ECR.RECEIPTVOID()
-        Dialogs.Answer(Sub() F.btnInchidere.PerformClick())
-        Assert.AreEqual({"APA MINERALA 2L 1.0000 x 3.50"}, Lines())
-        Assert.AreEqual(2, Service.TblZrap.Rows.Count)
-        Service.TblSync.Rows.Clear()
-        Service.DataCL.pnImpTotal = 0
+        ' A card over the total, then a cheque the register refuses (its receipt closed on the
+        ' card): the sale closes once, as the register printed it.
+        Scan("5941234000020")
+        Click(F._CARD)
+        Keypad("50")
+        Click(F._CEC)
+        Keypad("10")
+        bon = Close()
+        Assert.AreEqual({"102;9.90;1.58;19;1.0000;0~", "3;50;", "2;0;"}, bon.Skip(1).ToArray)
+        Assert.IsEmpty(Lines())
+        Assert.AreEqual(3, Service.TblZrap.Rows.Count)
         ' A line the register refuses (VAT 24, tax level 5 of a register with 4): the receipt is
         ' closed with the lines before it, paid as chosen; the line stays for a new receipt.
         S.bImpType = False
@@ -327,7 +330,7 @@ Public Class SalesTests
         Assert.AreEqual({"101;3.50;0.56;19;1.0000;0", "~", "3;3.5;"}, bon.Skip(1).ToArray)
         StringAssert.Contains("APA MINERALA 2L  1.000 BUC x 3.50 = 3.50  TVA 1" & vbLf & "CARD  3.50" & vbLf & "TOTAL  3.50", Printed("ecr_receipts.txt").Substring(ecrBefore).Replace(vbCr, ""))
         Assert.AreEqual({"VIN IMPORT 1.0000 x 20.00"}, Lines())
-        Assert.AreEqual("3.5", Service.TblZrap.Rows(2)("valoare"))
+        Assert.AreEqual("3.5", Service.TblZrap.Rows(3)("valoare"))
     End Sub
 
     <Test> Public Sub ClosesOnDatprint()

@@ -116,8 +116,8 @@ Partial Public Class POSForm
         End Select
     End Sub
     ''' <summary>
-    ''' Returns False when fiscal printing fails and the user declines closing without printing,
-    ''' or when the register refuses a payment of the line-by-line receipt.
+    ''' Returns False only when fiscal printing fails and the user declines closing without
+    ''' printing.
     ''' </summary>
     Private Function InchidereBon(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCASH As Double, ByVal codCLIENT As String) As Boolean
         Dim bResult As Boolean = True
@@ -152,7 +152,8 @@ Partial Public Class POSForm
                             End Select
                         End If
                     Case True 'Zreport
-                        Return ImprimaInchidere(payCARD, payCHECK, payCASH, codCLIENT)
+                        ' The outcome of this path is not checked, so the method returns True.
+                        ImprimaInchidere(payCARD, payCHECK, payCASH, codCLIENT)
                 End Select
         End Select
         Return True
@@ -259,7 +260,7 @@ Partial Public Class POSForm
         Return True
 
     End Function
-    Private Function ImprimaInchidere(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCash As Double, ByVal codCLIENT As String) As Boolean
+    Private Sub ImprimaInchidere(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCash As Double, ByVal codCLIENT As String)
         Dim nIndex As Integer = TblBon.Rows.Count
         Dim row As System.Data.DataRow
         Dim oStreamWriter As System.IO.StreamWriter
@@ -333,16 +334,16 @@ Partial Public Class POSForm
             oStreamWriter.WriteLine(sCurrentLine)
         Next yy
         'write pay
-        ImprimaInchidere = Pay(payCARD, payCHECK, payCash, oStreamWriter, True)
+        Pay(payCARD, payCHECK, payCash, oStreamWriter, True)
 
         ' The total is kept for the daily report and then cleared so the next receipt starts from
-        ' zero; a refused payment keeps it for the next try.
+        ' zero.
         nZTotal = DataCL.pnImpTotal
-        If ImprimaInchidere Then DataCL.pnImpTotal = 0
+        DataCL.pnImpTotal = 0
         oStreamWriter.Flush()
         oStreamWriter.Close()
 
-    End Function
+    End Sub
     Private Sub CreateBonNefiscal(ByVal payCARD As Double, ByVal payCHECK As Double, ByVal payCASH As Double, ByVal codCLIENT As String)
         Dim nIndex As Integer = TblBon.Rows.Count
         Dim row As System.Data.DataRow

@@ -120,11 +120,12 @@ Public Class StartTests
         Return Dialogs.Answer(Sub() app.GetType.GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, {Nothing, Nothing}))
     End Function
 
-    ' A PIN typed on the login keypad, then ENTER (or on a keyboard, then Enter). The sales screen
-    ' that opens is activated, as a window manager does, its cashier read, and closed; then the
-    ' login is closed too.
-    Private Shared Function Login(ByVal pin As String, ByRef cashier As String, Optional ByVal keyboard As Boolean = False) As List(Of String)
+    ' A PIN typed on the login keypad, then ENTER. The sales screen that opens is activated, as a
+    ' window manager does, its cashier read, and closed (a logout); then thenTyped, when given, is
+    ' typed on a keyboard at the same PIN window, then Enter; then the login is closed too.
+    Private Shared Function Login(ByVal pin As String, ByRef cashier As String, Optional ByVal thenTyped As String = Nothing) As List(Of String)
         Dim typed As Boolean = False
+        Dim keyboard As Boolean = False
         Dim name As String = Nothing
         Dim said As List(Of String) = Dialogs.Answer(Sub() Service.LoginFRM.ShowDialog(),
             Sub(f)
@@ -132,6 +133,9 @@ Public Class StartTests
                     f.GetType.GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
                     name = Service.POSFRM.lblUtilizator.Text
                     f.Close()
+                    If thenTyped IsNot Nothing Then
+                        pin = thenTyped : thenTyped = Nothing : keyboard = True : typed = False : name = Nothing
+                    End If
                 ElseIf name IsNot Nothing Then
                     f.Close()
                 ElseIf Not typed Then
@@ -242,7 +246,7 @@ Public Class StartTests
         Dim cashier As String = Nothing
         Assert.IsEmpty(Login("2222", cashier))
         Assert.AreEqual("DAN MARIN", cashier)
-        Assert.IsEmpty(Login("1111", cashier, True))
+        Assert.IsEmpty(Login("2222", cashier, "1111"))
         Assert.AreEqual("ANA POPA", cashier)
         Assert.AreEqual({"Cod PIN incorect !!! "}, Login("9999", cashier).ToArray)
         Assert.IsNull(cashier)

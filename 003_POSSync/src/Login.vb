@@ -140,6 +140,7 @@ Public Class Login
             Service.Pintest = ""
             Me.PinBox.Text = "" ' Anulare text pin'
             Me.PIN.Text = ""    ' Reset cod PIN pe afisaj
+            Me.LoginOK.Enabled = False
             ' The sales screen opens modally, so this screen stays open underneath until it
             ' closes.
             POSFRM.ShowDialog()
@@ -149,7 +150,7 @@ Public Class Login
 
     Private Function logg() As Boolean
 
-        ' While the button is disabled (no keypad digit since load or clear), the PIN is read from
+        ' While the button is disabled (no keypad digit since load, clear or login), the PIN is read from
         ' the PinBox text instead of the keypad buffer.
         If Not Me.LoginOK.Enabled Then Service.Pintest = PinBox.Text
 

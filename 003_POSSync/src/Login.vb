@@ -150,8 +150,8 @@ Public Class Login
 
     Private Function logg() As Boolean
 
-        ' While the button is disabled (no keypad digit since load, clear or login), the PIN is read from
-        ' the PinBox text instead of the keypad buffer.
+        ' While the button is disabled (no keypad digit since load, clear or login), the PIN is read
+        ' from the PinBox text instead of the keypad buffer.
         If Not Me.LoginOK.Enabled Then Service.Pintest = PinBox.Text
 
         ' Any exception during the lookup counts as a failed login, and the PIN is cleared on
